@@ -122,7 +122,7 @@ Public Class Form11
         Call cLangList.mGetList()
         ' The list is 1-based.
         For i = 1 To cLangList.pLangListMax
-            Me.cboLanguage.Items.Add(cLangList.pList(i))
+            Me.cboLanguage.Items.Add(cLangList.pLangList(i))
         Next i
 
         cLangList = Nothing

@@ -3,10 +3,10 @@ Partial Public Class Form8
 	
 	Dim mlngRecordLen As Integer
     Private Change_Flg As Short
-    Public ctlGraphicButton1() As ctlGraphicButton.ctlGraphicButton
-    Public ctlGraphicSpin1() As ctlGraphicSpin.ctlGraphicSpin
-    Public ctlModel() As ctlGraphicCombo.ctlGraphicCombo
-    Public Text1() As System.Windows.Forms.TextBox
+    Public ctlGraphicButton1(3) As ctlGraphicButton.ctlGraphicButton
+    Public ctlGraphicSpin1(20) As ctlGraphicSpin.ctlGraphicSpin
+    Public ctlModel(1) As ctlGraphicCombo.ctlGraphicCombo
+    Public Text1(20) As System.Windows.Forms.TextBox
     <VBFixedString(20)> Private tmpModelName As String
     <VBFixedString(15)> Private tmpNotchName As String
     <VBFixedString(3)> Private tmpHz As String
