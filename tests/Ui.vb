@@ -1,0 +1,21 @@
+Imports System.Reflection
+
+''' <summary>
+''' What a user's mouse and keyboard do, for the tests: calls a control's protected OnXxx method,
+''' which raises the event that the program's handlers listen to.
+''' </summary>
+Public Module Ui
+
+    Public Sub Raise(ByVal target As Control, ByVal onMethod As String, ByVal args As EventArgs)
+        Dim m As MethodInfo = target.GetType().GetMethod(onMethod, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {args.GetType()}, Nothing)
+        m.Invoke(target, New Object() {args})
+    End Sub
+
+    Public Sub Press(ByVal target As Control, Optional ByVal y As Integer = 0)
+        Dim down As New MouseEventArgs(MouseButtons.Left, 1, 0, y, 0)
+        Raise(target, "OnMouseDown", down)
+        Raise(target, "OnMouseUp", down)
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+End Module
