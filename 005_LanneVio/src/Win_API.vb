@@ -171,7 +171,7 @@ Module Win_API
             m_intMax = 255
         End If
         ' Cleared first so that a cancelled dialog leaves m_strFileName empty.
-        m_strFileName = ""
+        Win_API.m_strFileName = ""
         'Create a buffer for the file.
         m_strFilename = m_strFileName
         ' Pads to m_intMax - 1 characters and then adds a null, e.g. 254 spaces and one null for
@@ -210,7 +210,7 @@ Module Win_API
             Case 1
                 ' The dialog writes the chosen path into the padded buffer followed by a null, so
                 ' only the text before the null is kept.
-                m_strFileName = sLeftOfNull(ofn.lpstrFile)
+                Win_API.m_strFileName = sLeftOfNull(ofn.lpstrFile)
                 m_strFileTitle = sLeftOfNull(ofn.lpstrFileTitle)
             Case Else
                 m_lngExtendedError = CommDlgExtendedError()
