@@ -266,9 +266,9 @@ Friend Class clsINICtrl
         tStr2 = vbCrLf & UCase(tKey) & "="
         tStr3 = vbCrLf & "["
 
-        ' InStr is 1-based and returns 0 when nothing is found. The section is matched
-        ' case-sensitively against its upper-case form.
-        Cp = InStr(1, tMemo, tStr1, CompareMethod.Binary)
+        ' InStr is 1-based and returns 0 when nothing is found. The section is matched in the
+        ' upper-cased text, so its case does not matter, as in mReadKey.
+        Cp = InStr(1, UCase(tMemo), tStr1, CompareMethod.Binary)
         '対象の文字列が見つかりません
         '追加
         If Cp = 0 Then
