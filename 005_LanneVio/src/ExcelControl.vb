@@ -507,9 +507,9 @@ Public Class ExcelControl
             xlApp.CutCopyMode = 0               'Accessのエラー対策（クリップボードをクリアする）
 
             xlShapes = xlSheet.Shapes
-            ' Item(1) is the first shape in the sheet's collection. It is the pasted picture only
-            ' when the sheet held no shapes before the paste.
-            xlShape = xlShapes.Item(1)
+            ' The pasted picture is the last item in Shapes, also when the sheet held shapes
+            ' before the paste.
+            xlShape = xlShapes.Item(xlShapes.Count)
             ' Nudges the shape 2.25 points right and 3 points down from the selected cell's
             ' corner.
             xlShape.IncrementLeft(2.25)
