@@ -12,7 +12,7 @@ trap 'rm -rf "$work"' EXIT
 cp -r tests/bin/Debug/. "$work"
 cp -r "$packages/xunit.runner.console/2.9.3/tools/net48/." "$work"
 status=0
-(cd "$work" && MONO_IOMAP=all xvfb-run -a mono xunit.console.exe Tests.dll -parallel none -noshadow) | tee "$work/xunit.log" || status=$?
+(cd "$work" && MONO_IOMAP=all timeout 1200 xvfb-run -a mono xunit.console.exe Tests.exe -parallel none -noshadow) | tee "$work/xunit.log" || status=$?
 # The plain closing line: N passed, N failed.
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$work/xunit.log" |
   awk '{print "tests: " $1 - $2 - $3 - $4 " passed, " $2 + $3 " failed, " $4 " skipped"}'

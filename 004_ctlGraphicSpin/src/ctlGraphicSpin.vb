@@ -10,6 +10,18 @@ Partial Public Class ctlGraphicSpin
         UserControl_Initialize()
     End Sub
 
+    ''' <summary>
+    ''' The control sizes itself to its picture (mResize), so the layout's own sizing stays off,
+    ''' whatever a host sets: under Mono the two would resize each other without end.
+    ''' </summary>
+    Public Overrides Property AutoSize() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
     Public Shadows Property Enabled() As Boolean
         Get
             Enabled = MyBase.Enabled

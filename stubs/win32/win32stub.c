@@ -58,9 +58,11 @@ int WriteFile(int file, const unsigned char *buffer, int count, int *done, int o
     return n >= 0;
 }
 
+/* A handle is never one of the standard streams 0 to 2, so the 0 that the code keeps for a
+ * closed handle fails here, as a null handle does on Windows. */
 int CloseHandle(int handle)
 {
-    return close(handle) == 0;
+    return handle > 2 && close(handle) == 0;
 }
 
 /* ---- kernel32 profile (INI) files: sections and keys match ignoring case ---- */
