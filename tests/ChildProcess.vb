@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Tests.exe run on its own: a new start of LanneVio, for what a test can't do in its own process
-''' (Form11's button 2 ends the process; a language is chosen again at the next start).
+''' (Form11's button 2 ends the process; a language is chosen again at the next start; a language
+''' saved by Convert is listed at the next start).
 ''' </summary>
 Public Module ChildProcess
 
@@ -9,6 +10,9 @@ Public Module ChildProcess
         Select Case args(0)
             Case "language"
                 Console.WriteLine("Language=" & App.Forms.Form11.cboLanguage.Text)
+            Case "caption"
+                App.Forms.Form11.cboLanguage.Text = args(1)
+                Console.WriteLine(App.Forms.Form11._Command1_2.Text)
             Case "exit"
                 Console.WriteLine("Exit")
                 Console.Out.Flush()
