@@ -19,10 +19,14 @@ Public Class MenuTests
         form11.cboLanguage.Text = "Deutsch"
         Assert.Equal("Beenden", form11._Command1_2.Text)
         form11._Command1_0.PerformClick()
+        Assert.Equal("Drucken", App.Forms.Form2._ctlGraphicButton1_0.pCaption)
         Assert.Contains("Language=Deutsch", App.ReadFile("Def.ini"))
         Assert.Contains("Language=Deutsch", App.RunChild("language"))
         App.Menu()
         Assert.Equal("Exit", form11._Command1_2.Text)
+        form11._Command1_0.PerformClick()
+        Assert.Equal("Print", App.Forms.Form2._ctlGraphicButton1_0.pCaption)
+        App.Menu()
     End Sub
 
     <Fact>

@@ -210,13 +210,15 @@ Module Module1
 
     '-------------------------
     Public Sub Caption_To_Tag(ByVal Frm As Control)
-        ' Stores each control's current caption in Tag, so later translations look up this text
-        ' rather than text already translated. Only direct children of Frm are visited;
-        ' Caption_To_Tag3 also walks nested containers. This must run before Caption_Change.
+        ' Stores each control's caption in Tag once, when Tag is still empty, so later
+        ' translations look up this text rather than text already translated, however often a
+        ' form is shown. Only direct children of Frm are visited; Caption_To_Tag3 also walks
+        ' nested containers. This must run before Caption_Change.
         Dim Con As Short
         With Frm
 
             For Con = 0 To .Controls.Count - 1
+                If .Controls(Con).Tag IsNot Nothing Then Continue For
                 If TypeOf .Controls(Con) Is Label Or TypeOf .Controls(Con) Is Button Or TypeOf .Controls(Con) Is GroupBox Or TypeOf .Controls(Con) Is RadioButton Or TypeOf .Controls(Con) Is CheckBox Then
 
                     .Controls(Con).Tag = .Controls(Con).Text
