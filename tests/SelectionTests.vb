@@ -1,0 +1,103 @@
+Imports System.IO
+Imports LanneVio
+
+''' <summary>Form2, the selection window that Form11's button 0 opens (issue 5).</summary>
+<Collection("LanneVio")>
+Public Class SelectionTests
+
+    Private ReadOnly Property F2 As Form2
+        Get
+            Return App.Forms.Form2
+        End Get
+    End Property
+
+    ''' <summary>Opens the selection as a user does, with the total supply air typed in.</summary>
+    Private Sub OpenSelection(Optional ByVal airflow As String = "400")
+        App.Menu()
+        App.Forms.Form11._Command1_0.PerformClick()
+        F2.optRoomConditions(1).Checked = True
+        Enter(6, airflow)
+    End Sub
+
+    ''' <summary>Types a value in Text1(index) and leaves the box.</summary>
+    Private Sub Enter(ByVal index As Integer, ByVal value As String)
+        F2.Text1(index).Text = value
+        Ui.Raise(F2.Text1(index), "OnLeave", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Runs click, answering the modal window (a dialog or a message box) it shows.</summary>
+    Private Sub Modal(ByVal click As Action, ByVal answer As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal AndAlso o.Visible)
+                                   If f IsNot Nothing Then
+                                       timer.Stop()
+                                       answer(f)
+                                   End If
+                               End Sub
+        timer.Start()
+        click()
+        timer.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub Conditions_ListTheUnitsThatFit_AndAPickShowsItsResults()
+        OpenSelection("400")
+        Dim fits = F2.List1.Items.Cast(Of String)().ToList()
+        Assert.NotEmpty(fits)
+        F2.List1.SelectedIndex = fits.Count - 1
+        Assert.StartsWith(Module1.G_Sele_Model, fits.Last())
+        Assert.True(CDbl(F2.Label23(0).Text) > 0, "temperature efficiency of the pick")
+        Enter(6, "30000")
+        Assert.DoesNotContain(fits.Last(), F2.List1.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub InputCheck_BringsAValueBackToTheNearestLimit()
+        OpenSelection()
+        Enter(13, "80")
+        Assert.Equal("50", F2.Text1(13).Text)
+        Enter(14, "150")
+        Assert.Equal("100", F2.Text1(14).Text)
+        Enter(8, "-5")
+        Assert.Equal("0", F2.Text1(8).Text)
+    End Sub
+
+    <Fact>
+    Public Sub ChartButton_PlotsThePick_AndEconomicalButtonSwitches()
+        OpenSelection()
+        Ui.Press(F2.ctlGraphicButton1(3).Controls(0))
+        Assert.True(App.Forms.Form3.Visible)
+        Dim before = Chart()
+        F2.List1.SelectedIndex = F2.List1.Items.Count - 1
+        Enter(13, "-10")
+        Assert.NotEqual(before, Chart())
+        Ui.Press(F2.ctlGraphicButton1(2).Controls(0))
+        Assert.True(App.Forms.Form8.Visible)
+    End Sub
+
+    Private Function Chart() As String
+        Using s As New MemoryStream()
+            App.Forms.Form3.Picture1.Image.Save(s, Imaging.ImageFormat.Png)
+            Return System.Convert.ToBase64String(s.ToArray())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ModelsMenu_TheChoiceLimitsTheList()
+        OpenSelection()
+        Dim first = Module1.G_Sele_Model
+        Modal(Sub() F2.Models.PerformClick(),
+              Sub(f)
+                  Dim f1 = App.Forms.Form1
+                  f1.Check2(0).CheckState = CheckState.Unchecked
+                  For i = 1 To 8
+                      If f1.Label23(i).Text = first Then f1.Check2(i).CheckState = CheckState.Unchecked
+                  Next
+                  f1.Command1.PerformClick()
+              End Sub)
+        Assert.NotEmpty(F2.List1.Items)
+        Assert.DoesNotContain(F2.List1.Items.Cast(Of String)(), Function(s) s.StartsWith(first & " "))
+    End Sub
+
+End Class
