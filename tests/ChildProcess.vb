@@ -9,6 +9,8 @@ Public Module ChildProcess
         Select Case args(0)
             Case "language"
                 Console.WriteLine("Language=" & App.Forms.Form11.cboLanguage.Text)
+            Case "price"
+                Console.WriteLine(LanneVio.Module3.Price_Data(2).Model.Trim() & "=" & LanneVio.Module3.Price_Data(2).Price)
             Case "exit"
                 Console.WriteLine("Exit")
                 Console.Out.Flush()

@@ -100,4 +100,105 @@ Public Class SelectionTests
         Assert.DoesNotContain(F2.List1.Items.Cast(Of String)(), Function(s) s.StartsWith(first & " "))
     End Sub
 
+    <Fact>
+    Public Sub UnitsMenu_SwitchesTheDisplayUnits_AndTheValuesFollow()
+        OpenSelection()
+        Enter(0, "20")
+        Modal(Sub() F2.Units.PerformClick(), Sub(f)
+                                                  App.Forms.Form4.Option1(1).Checked = True
+                                                  App.Forms.Form4.Command1.PerformClick()
+                                              End Sub)
+        Assert.Equal("68", F2.Text1(0).Text)
+        Modal(Sub() F2.Units.PerformClick(), Sub(f)
+                                                  App.Forms.Form4.Option1(0).Checked = True
+                                                  App.Forms.Form4.Command1.PerformClick()
+                                              End Sub)
+        Assert.Equal("20", F2.Text1(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub PriceMenu_SavesThePrices_AndTheNextStartReadsThem()
+        OpenSelection()
+        Modal(Sub() F2.Price.PerformClick(), Sub(f)
+                                                  Dim f7 = App.Forms.Form7
+                                                  f7.Text1(1).Text = "4321"
+                                                  Ui.Raise(f7.Text1(1), "OnLeave", EventArgs.Empty)
+                                                  f7.Command1(0).PerformClick()
+                                              End Sub)
+        Assert.Equal(4321, Module3.Price_Data(2).Price)
+        Assert.Contains(Module3.Price_Data(2).Model.Trim() & "=4321", App.RunChild("price"))
+    End Sub
+
+    <Fact>
+    Public Sub FileMenu_NewSaveAsOpenSave()
+        Dim file = Path.Combine(Path.GetTempPath(), "selection-test.los")
+        IO.File.Delete(file)
+        OpenSelection()
+        Enter(13, "-5")
+        Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", file)
+        Try
+            F2.Saveas.PerformClick()
+            Assert.True(IO.File.Exists(file))
+            Assert.True(F2.Save.Enabled)
+            F2.New_Renamed.PerformClick()
+            Assert.NotEqual("-5", F2.Text1(13).Text)
+            Assert.False(F2.Save.Enabled)
+            F2.Open.PerformClick()
+            Assert.Equal("-5", F2.Text1(13).Text)
+            Enter(13, "12")
+            IO.File.Delete(file)
+            F2.Save.PerformClick()
+            F2.New_Renamed.PerformClick()
+            F2.Open.PerformClick()
+            Assert.Equal("12", F2.Text1(13).Text)
+        Finally
+            Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", Nothing)
+        End Try
+        Modal(Sub() F2.Exit_Renamed.PerformClick(), Sub(f) f.DialogResult = DialogResult.OK)
+        Assert.False(F2.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Print_FillsTheSelectionTemplate()
+        OpenSelection()
+        Dim model = Module1.G_Sele_Model
+        Dim output As New StringWriter()
+        Dim console0 = Console.Out
+        Console.SetOut(output)
+        Try
+            Ui.Press(F2.ctlGraphicButton1(0).Controls(0))
+            F2.Print_Renamed.PerformClick()
+        Finally
+            Console.SetOut(console0)
+        End Try
+        Dim cells = output.ToString().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(2, cells.Where(Function(c) c.Contains("=" & model & " x")).Count())
+    End Sub
+
+    <Fact>
+    Public Sub Help_OpensTheManualAndTheDatasheetWithTheRegisteredViewer()
+        Dim got = Path.GetFullPath("viewer.txt")
+        IO.File.WriteAllText("viewer.sh", "echo ""$1"" >> " & got)
+        OpenSelection()
+        Using ext = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(".pdf"),
+              cmd = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("lanneviotest\shell\open\command")
+            ext.SetValue("", "lanneviotest")
+            cmd.SetValue("", "sh viewer.sh ""%1""")
+        End Using
+        Try
+            F2.LanneVio_Help.PerformClick()
+            Ui.Press(F2.ctlGraphicButton1(1).Controls(0))
+            For i = 1 To 50
+                If IO.File.Exists(got) AndAlso IO.File.ReadAllLines(got).Length = 2 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(".pdf")
+            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("lanneviotest")
+        End Try
+        Dim lines = IO.File.ReadAllLines(got)
+        Assert.EndsWith("LanneVio.PDF", lines(0))
+        Assert.EndsWith(Module1.G_Sele_Model & "_" & Module1.G_Sele_Hz & ".PDF", lines(1))
+    End Sub
+
 End Class
