@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Tests.exe run on its own: a new start of LanneVio, for what a test can't do in its own process
 ''' (Form11's button 2 ends the process; a language is chosen again at the next start; a language
-''' saved by Convert is listed at the next start).
+''' saved by Convert is listed at the next start; prices are read again at the next start).
 ''' </summary>
 Public Module ChildProcess
 
@@ -13,6 +13,8 @@ Public Module ChildProcess
             Case "caption"
                 App.Forms.Form11.cboLanguage.Text = args(1)
                 Console.WriteLine(App.Forms.Form11._Command1_2.Text)
+            Case "price"
+                Console.WriteLine(LanneVio.Module3.Price_Data(2).Model.Trim() & "=" & LanneVio.Module3.Price_Data(2).Price)
             Case "exit"
                 Console.WriteLine("Exit")
                 Console.Out.Flush()
