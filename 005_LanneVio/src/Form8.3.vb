@@ -6,6 +6,10 @@ Partial Public Class Form8
 	Private Sub Get_Setting_DEF(ByRef mode As Boolean) '当初設定と同じ
 		Dim Index As Short
 		Dim strNotch As String
+		' The loaded model and notch are kept first: setting the power supply lists the models again
+		' and selects the first, which overwrites G_Cal_Model and G_Cal_Notch.
+		Dim strModel As String = G_Cal_Model
+		strNotch = G_Cal_Notch
 		' G_Start is 0 while the stored values are loaded and is set back to -1 before the final
 		' recalculation call.
 		G_Start = 0
@@ -83,13 +87,12 @@ Partial Public Class Form8
 				Model_Disp()
 			End If
 		End If
-		' G_Cal_Notch is saved here and put back after the model is selected, so the notch search
-		' below matches the value held before that selection.
-		strNotch = G_Cal_Notch
+		' G_Cal_Notch is put back after the model is selected, so the notch search below matches
+		' the loaded value.
 		' There is no Exit For, so the last matching entry wins; with no match the list index is
 		' left unchanged.
 		For Index = 0 To ctlModel(0).pListCount - 1
-			If ctlModel(0).pList(Index) = G_Cal_Model Then ctlModel(0).pListIndex = Index
+			If ctlModel(0).pList(Index) = strModel Then ctlModel(0).pListIndex = Index
 		Next 
 		G_Cal_Notch = strNotch
 		For Index = 0 To ctlModel(1).pListCount - 1

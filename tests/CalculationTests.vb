@@ -1,0 +1,248 @@
+Imports System.IO
+Imports LanneVio.Module3
+Imports LanneVio.Module4
+
+''' <summary>The economical calculation, Form8 with Form9 (issue 6), and the rules of Module4.</summary>
+<Collection("LanneVio")>
+Public Class CalculationTests
+
+    ''' <summary>Form11's button 1: Form8 shows, started, with Form9 loaded behind it.</summary>
+    Private Function Calculation() As LanneVio.Form8
+        App.Menu()
+        App.Forms.Form11._Command1_1.PerformClick()
+        Return App.Forms.Form8
+    End Function
+
+    ''' <summary>Types a value into one of Form8's boxes and leaves it, as a user does.</summary>
+    Private Sub Enter(ByVal box As TextBox, ByVal value As String)
+        box.Text = value
+        Raise(box, "OnLeave", EventArgs.Empty)
+    End Sub
+
+    Private Sub Choose(ByVal combo As ctlGraphicCombo.ctlGraphicCombo, ByVal item As String)
+        Dim list As ListBox = combo.Controls.OfType(Of ListBox)().Single()
+        list.SelectedIndex = list.Items.IndexOf(item)
+    End Sub
+
+    <Fact>
+    Public Sub Inputs_GiveTheYearlyCostsAndPayback()
+        Dim form8 = Calculation()
+        Choose(form8.ctlFrequency, "220V 60Hz")
+        Choose(form8.ctlModel(0), "LV-800")
+        Choose(form8.ctlModel(1), form8.ctlModel(1).pList(1))
+        Enter(form8.Text1(12), "10")
+        Assert.Equal("LV-800", G_Cal_Model)
+        Assert.Equal("60", G_Cal_Hz)
+        Dim saving = Fix(10 * Outp_Heating.Recoverd / Inp_Heating.Cop * Outp_Heating.OP_Time + 0.5)
+        Assert.True(saving > 0)
+        Assert.Equal(saving.ToString("#,##0.00"), App.Forms.Form9.Label5(0).Text)
+        Assert.Equal(CStr(Outp_Heating.Recoverd), App.Forms.Form9.Label3(0).Text)
+        Assert.Equal(Fix(G_Cal_EleCost).ToString("#,##0.00"), App.Forms.Form9.Label6(0).Text)
+        Assert.NotEqual("", form8.Label3(20).Text)
+    End Sub
+
+    <Fact>
+    Public Sub InputCheck_HoldsValuesWithinTheirLimits()
+        Dim form8 = Calculation()
+        Enter(form8.Text1(4), "150")
+        Assert.Equal("100", form8.Text1(4).Text)
+        Enter(form8.Text1(2), "-60")
+        Assert.Equal("-40", form8.Text1(2).Text)
+        Enter(form8.Text1(14), "")
+        Assert.Equal("1.5", form8.Text1(14).Text)
+        Assert.Equal(1.5, Inp_Heating.Cop)
+        Enter(form8.Text1(4), "50")
+        Enter(form8.Text1(2), "20")
+        Enter(form8.Text1(14), "2")
+    End Sub
+
+    <Fact>
+    Public Sub Bonus_LowersTheUnitsLineInThePaybackChart()
+        Dim form8 = Calculation()
+        Choose(form8.ctlFrequency, "230V 50Hz")
+        Choose(form8.ctlModel(0), "LV-250")
+        EnterPrice(form8, "3000")
+        Dim form9 = App.Forms.Form9
+        Assert.InRange(G_Cal_PaybackYear, 1, 30)
+        Dim before = Pixels(form9.Picture1.Image)
+        form9.Text1.Text = "2000"
+        form9.Check1.Checked = True
+        Assert.Equal(2000D, G_Cal_Bonus)
+        Assert.NotEqual(before, Pixels(form9.Picture1.Image))
+        form9.Check1.Checked = False
+        form9.Text1.Text = "0"
+    End Sub
+
+    Private Function Pixels(ByVal image As Image) As String
+        Using stream As New MemoryStream()
+            image.Save(stream, Imaging.ImageFormat.Png)
+            Return System.Convert.ToBase64String(stream.ToArray())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Buttons_ShowPaybackAndSwitchToSelectionAndBack()
+        Dim form8 = Calculation()
+        Press(form8.ctlGraphicButton1(3).Controls(0))
+        Assert.True(App.Forms.Form9.Visible)
+        Press(form8.ctlGraphicButton1(2).Controls(0))
+        Assert.True(App.Forms.Form2.Visible)
+        Assert.False(form8.Visible)
+        Press(App.Forms.Form2.ctlGraphicButton1(2).Controls(0))
+        Assert.True(form8.Visible)
+        Assert.False(App.Forms.Form2.Visible)
+        App.Menu()
+    End Sub
+
+    <Fact>
+    Public Sub FileMenu_SavesOpensAndStartsANewCalculation()
+        Dim form8 = Calculation()
+        Dim file = Path.Combine(Path.GetTempPath(), "calc-test")
+        Choose(form8.ctlModel(0), "LV-500")
+        Dim notch = form8.ctlModel(1).pList(2)
+        Choose(form8.ctlModel(1), notch)
+        Enter(form8.Text1(6), "12")
+        Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", file)
+        Try
+            form8.Saveas.PerformClick()
+            Assert.True(IO.File.Exists(file & ".cal"))
+            form8.New_Renamed.PerformClick()
+            Assert.Equal("10", form8.Text1(6).Text)
+            Choose(form8.ctlModel(0), "LV-250")
+            Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", file & ".cal")
+            form8.Open.PerformClick()
+            Assert.Equal("12", form8.Text1(6).Text)
+            Assert.Equal("LV-500", form8.ctlModel(0).pText)
+            Assert.Equal(notch, G_Cal_Notch)
+            Assert.Equal(12S, Inp_Heating.Hour_Day)
+            Enter(form8.Text1(6), "14")
+            IO.File.Delete(file & ".cal")
+            form8.Save.PerformClick()
+            Assert.True(IO.File.Exists(file & ".cal"))
+        Finally
+            Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", Nothing)
+            IO.File.Delete(file & ".cal")
+        End Try
+    End Sub
+
+    ''' <summary>Opens a menu's dialog (Form4, Form7), lets the step act in it, and closes it.</summary>
+    Private Sub InDialog(ByVal dialog As Form, ByVal item As ToolStripMenuItem, ByVal inside As Action)
+        ' Shown comes only at a form's first showing: a timer acts once the dialog is up.
+        Dim shown = False
+        Using timer As New Timer()
+            timer.Interval = 50
+            AddHandler timer.Tick, Sub(s, e)
+                                       If Not dialog.Visible Then Return
+                                       timer.Stop()
+                                       shown = True
+                                       inside()
+                                       dialog.Close()
+                                   End Sub
+            timer.Start()
+            item.PerformClick()
+        End Using
+        Assert.True(shown)
+    End Sub
+
+    ''' <summary>The Price menu: the first model (LV-250) gets its price, and OK keeps it.</summary>
+    Private Sub EnterPrice(ByVal form8 As LanneVio.Form8, ByVal price As String)
+        Dim form7 = App.Forms.Form7
+        InDialog(form7, form8.Price, Sub()
+                                         form7.Text1(0).Text = price
+                                         Raise(form7.Text1(0), "OnLeave", EventArgs.Empty)
+                                         form7.Command1(0).PerformClick()
+                                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnitsAndPriceMenus_OpenTheirWindows()
+        Dim form8 = Calculation()
+        InDialog(App.Forms.Form4, form8.Units, Sub() Return)
+        Choose(form8.ctlModel(0), "LV-250")
+        EnterPrice(form8, "3000")
+        Assert.Equal(3000D, G_Cal_Price)
+        Assert.Equal(3000D.ToString("#,##0.00"), App.Forms.Form9.Label7(1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub PrintButton_FillsTheCalculationReport()
+        Dim form8 = Calculation()
+        Dim output As New StringWriter()
+        Dim console = System.Console.Out
+        System.Console.SetOut(output)
+        Try
+            Press(form8.ctlGraphicButton1(0).Controls(0))
+        Finally
+            System.Console.SetOut(console)
+        End Try
+        Assert.Contains("!R8C2=" & G_Cal_Model & " x 1 unit", output.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub DatasheetAndHelp_OpenThePdfWithTheRegisteredViewer()
+        Dim form8 = Calculation()
+        Dim got = Path.Combine(Path.GetTempPath(), "calc-viewer.txt")
+        Dim ext = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(".pdf")
+        ext.SetValue("", "lannevio.test.pdf")
+        Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("lannevio.test.pdf\shell\open\command").SetValue("", "sh -c ""echo $0 >> " & got & """ ""%1""")
+        Try
+            Press(form8.ctlGraphicButton1(1).Controls(0))
+            form8.Economical_Calculation_Help.PerformClick()
+            For i = 1 To 50
+                If File.Exists(got) AndAlso File.ReadAllLines(got).Length = 2 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Dim lines = File.ReadAllLines(got)
+            Assert.EndsWith(G_Cal_Model & "_" & G_Cal_Hz & ".PDF", lines(0))
+            Assert.EndsWith("Calculation.PDF", lines(1))
+        Finally
+            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("lannevio.test.pdf")
+            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKey(".pdf")
+            File.Delete(got)
+        End Try
+    End Sub
+
+    ' The rules of Module4 that the payback rests on.
+
+    Private Sub Costs(ByVal price As Decimal, ByVal cost As Decimal, ByVal conventional As Decimal)
+        G_Cal_Price = price : G_Cal_Price1 = 0 : G_Cal_Price2 = 0
+        G_Cal_EleCost = cost : G_Cal_EleCost1 = cost : G_Cal_EleCost2 = conventional
+    End Sub
+
+    <Fact>
+    Public Sub PaybackCal_FindsTheFirstYearTheUnitCostsLessOrGivesUp()
+        Costs(300000D, 10000D, 60000D)
+        G_Cal_Price2 = 100000D
+        Payback_Cal()
+        Assert.Equal(5, G_Cal_PaybackYear)
+        Costs(300000D, 60000D, 10000D)
+        Payback_Cal()
+        Assert.Equal(31, G_Cal_PaybackYear)
+        Costs(300000D, 0D, 10000D)
+        G_Cal_PaybackYear = 7
+        Payback_Cal()
+        Assert.Equal(7, G_Cal_PaybackYear)
+    End Sub
+
+    <Fact>
+    Public Sub RealAirVolume_FollowsTheCurveAndStopsAtZeroOrAboveHighPressure()
+        Dim unit = Unit_Data(0)
+        Try
+            Unit_Data(0).QuoramA = 0 : Unit_Data(0).QuoramB = 0 : Unit_Data(0).QuoramC = 0
+            Unit_Data(0).QuoramD = -2 : Unit_Data(0).QuoramE = 300
+            Unit_Data(0).Bunrui = "1" : Unit_Data(0).HighPressure = 120
+            G_Cal_SSP = 50
+            Assert.Equal(200.0, Real_air_Volume(0S))
+            G_Cal_SSP = 200
+            Unit_Data(0).Bunrui = "0"
+            Assert.Equal(0.0, Real_air_Volume(0S))
+            G_Cal_SSP = 130
+            Assert.Equal(40.0, Real_air_Volume(0S))
+            Unit_Data(0).Bunrui = "1"
+            Assert.Equal(0.0, Real_air_Volume(0S))
+        Finally
+            Unit_Data(0) = unit
+        End Try
+    End Sub
+
+End Class
