@@ -165,17 +165,25 @@ Public Class CalculationTests
     End Sub
 
     <Fact>
-    Public Sub PrintButton_FillsTheCalculationReport()
+    Public Sub PrintButton_FillsTheCalculationReportInTheChosenUnits()
         Dim form8 = Calculation()
+        Dim form4 = App.Forms.Form4
         Dim output As New StringWriter()
         Dim console = System.Console.Out
+        InDialog(form4, form8.Units, Sub() form4.Option1(1).Checked = True)
+        Dim outdoor = form8.Text1(16).Text
         System.Console.SetOut(output)
         Try
             Press(form8.ctlGraphicButton1(0).Controls(0))
         Finally
             System.Console.SetOut(console)
+            InDialog(form4, form8.Units, Sub() form4.Option1(0).Checked = True)
         End Try
-        Assert.Contains("!R8C2=" & G_Cal_Model & " x 1 unit", output.ToString())
+        Dim report = output.ToString()
+        Assert.Contains("!R8C2=" & G_Cal_Model & " x 1 unit", report)
+        Assert.Contains("!R15C2=" & form8.Label13(1).Text & "(°F)", report)
+        Assert.Contains("!R15C3=" & outdoor & Environment.NewLine, report)
+        Assert.Contains("!R16C6=" & form8.Label13(6).Text & "(%)", report)
     End Sub
 
     <Fact>

@@ -2083,8 +2083,8 @@ SKIP_SELECT:
                 .mSetData(lngRow + 1, lngCol_420, Form8.Label13(1).Text & Form8.Label2(6).Text)
                 .mSetData(lngRow + 2, lngCol_420, Form8.Label1(20).Text & Form8.Label2(7).Text)
 
-                .mSetData(lngRow + 1, lngCol_380, Inp_Heating.Out_Temp)
-                .mSetData(lngRow + 1, lngCol_460, Inp_Cooling.Out_Temp)
+                .mSetData(lngRow + 1, lngCol_380, GetDispValueTemperature(Inp_Heating.Out_Temp))
+                .mSetData(lngRow + 1, lngCol_460, GetDispValueTemperature(Inp_Cooling.Out_Temp))
                 .mSetData(lngRow + 2, lngCol_380, Inp_Heating.Out_RH)
                 .mSetData(lngRow + 2, lngCol_460, Inp_Cooling.Out_RH)
 
@@ -2093,7 +2093,7 @@ SKIP_SELECT:
                 .mSetData(lngRow, lngCol_840, Caption_Change2("Cooling (Summer)"))
 
                 .mSetData(lngRow + 1, lngCol_800, Form8.Label13(5).Text & Form8.Label13(0).Text)
-                .mSetData(lngRow + 2, lngCol_800, Form8.Label13(6).Text & Form8.Label2(2).Text)
+                .mSetData(lngRow + 2, lngCol_800, Form8.Label13(6).Text & Form8.Label2(7).Text)
 
                 .mSetData(lngRow + 1, lngCol_920, GetDispValueTemperature(Outp_Heating.Su_Air_Temp))
                 .mSetData(lngRow + 1, lngCol_840, GetDispValueTemperature(Outp_Cooling.Su_Air_Temp))
@@ -2109,8 +2109,8 @@ SKIP_SELECT:
                 .mSetData(lngRow + 1, lngCol_420, Form8.Label13(4).Text & Form8.Label2(6).Text)
                 .mSetData(lngRow + 2, lngCol_420, Form8.Label1(7).Text & Form8.Label2(4).Text)
 
-                .mSetData(lngRow + 1, lngCol_380, Inp_Heating.In_Temp)
-                .mSetData(lngRow + 1, lngCol_460, Inp_Cooling.In_Temp)
+                .mSetData(lngRow + 1, lngCol_380, GetDispValueTemperature(Inp_Heating.In_Temp))
+                .mSetData(lngRow + 1, lngCol_460, GetDispValueTemperature(Inp_Cooling.In_Temp))
                 .mSetData(lngRow + 2, lngCol_380, Inp_Heating.In_RH)
                 .mSetData(lngRow + 2, lngCol_460, Inp_Cooling.In_RH)
 
