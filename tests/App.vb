@@ -51,4 +51,60 @@ Friend Module App
         End Using
     End Function
 
+    ''' <summary>Runs click, which shows a modal window (a dialog or a message box), and answers
+    ''' it once it is up; answer closes it. A timer waits for it: under Mono, Shown comes only at a
+    ''' form's first showing.</summary>
+    Public Sub Modal(ByVal click As Action, ByVal answer As Action(Of Form))
+        Dim answered As Boolean = False
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal AndAlso o.Visible)
+                                       If f Is Nothing Then Return
+                                       timer.Stop()
+                                       answered = True
+                                       answer(f)
+                                   End Sub
+            timer.Start()
+            click()
+        End Using
+        Assert.True(answered, "no modal window came up")
+    End Sub
+
+    ''' <summary>What the Excel stand-in prints (the filled cells) while work runs.</summary>
+    Public Function Printed(ByVal work As Action) As String
+        Dim output As New StringWriter()
+        Dim console0 As TextWriter = Console.Out
+        Console.SetOut(output)
+        Try
+            work()
+        Finally
+            Console.SetOut(console0)
+        End Try
+        Return output.ToString()
+    End Function
+
+    ''' <summary>Registers a viewer for .PDF in Mono's registry that records each path it gets,
+    ''' runs work, and gives back the paths of the first count runs; the keys go again.</summary>
+    Public Function ViewedPdfs(ByVal count As Integer, ByVal work As Action) As String()
+        Dim got As String = Path.GetFullPath("viewer.txt")
+        File.Delete(got)
+        File.WriteAllText("viewer.sh", "echo ""$1"" >> " & got)
+        Using ext = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(".pdf"),
+              cmd = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("lanneviotest\shell\open\command")
+            ext.SetValue("", "lanneviotest")
+            cmd.SetValue("", "sh viewer.sh ""%1""")
+        End Using
+        Try
+            work()
+            For i = 1 To 50
+                If File.Exists(got) AndAlso File.ReadAllLines(got).Length = count Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(".pdf")
+            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("lanneviotest")
+        End Try
+        Return File.ReadAllLines(got)
+    End Function
+
 End Module

@@ -125,61 +125,46 @@ Public Class CalculationTests
         End Try
     End Sub
 
-    ''' <summary>Opens a menu's dialog (Form4, Form7), lets the step act in it, and closes it.</summary>
-    Private Sub InDialog(ByVal dialog As Form, ByVal item As ToolStripMenuItem, ByVal inside As Action)
-        ' Shown comes only at a form's first showing: a timer acts once the dialog is up.
-        Dim shown = False
-        Using timer As New Timer()
-            timer.Interval = 50
-            AddHandler timer.Tick, Sub(s, e)
-                                       If Not dialog.Visible Then Return
-                                       timer.Stop()
-                                       shown = True
-                                       inside()
-                                       dialog.Close()
-                                   End Sub
-            timer.Start()
-            item.PerformClick()
-        End Using
-        Assert.True(shown)
-    End Sub
-
     ''' <summary>The Price menu: the first model (LV-250) gets its price, and OK keeps it.</summary>
     Private Sub EnterPrice(ByVal form8 As LanneVio.Form8, ByVal price As String)
         Dim form7 = App.Forms.Form7
-        InDialog(form7, form8.Price, Sub()
-                                         form7.Text1(0).Text = price
-                                         Raise(form7.Text1(0), "OnLeave", EventArgs.Empty)
-                                         form7.Command1(0).PerformClick()
-                                     End Sub)
+        App.Modal(Sub() form8.Price.PerformClick(), Sub(f)
+                                                        form7.Text1(0).Text = price
+                                                        Raise(form7.Text1(0), "OnLeave", EventArgs.Empty)
+                                                        form7.Command1(0).PerformClick()
+                                                    End Sub)
     End Sub
 
     <Fact>
     Public Sub UnitsAndPriceMenus_OpenTheirWindows()
         Dim form8 = Calculation()
-        InDialog(App.Forms.Form4, form8.Units, Sub() Return)
+        App.Modal(Sub() form8.Units.PerformClick(), Sub(f) f.Close())
         Choose(form8.ctlModel(0), "LV-250")
         EnterPrice(form8, "3000")
         Assert.Equal(3000D, G_Cal_Price)
         Assert.Equal(3000D.ToString("#,##0.00"), App.Forms.Form9.Label7(1).Text)
     End Sub
 
+    ''' <summary>The Units menu: the option is chosen and OK ends the dialog.</summary>
+    Private Sub Units(ByVal choice As RadioButton)
+        App.Modal(Sub() App.Forms.Form8.Units.PerformClick(), Sub(f)
+                                                                   choice.Checked = True
+                                                                   App.Forms.Form4.Command1.PerformClick()
+                                                               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PrintButton_FillsTheCalculationReportInTheChosenUnits()
         Dim form8 = Calculation()
         Dim form4 = App.Forms.Form4
-        Dim output As New StringWriter()
-        Dim console = System.Console.Out
-        InDialog(form4, form8.Units, Sub() form4.Option1(1).Checked = True)
+        Units(form4.Option1(1))
         Dim outdoor = form8.Text1(16).Text
-        System.Console.SetOut(output)
+        Dim report As String
         Try
-            Press(form8.ctlGraphicButton1(0).Controls(0))
+            report = App.Printed(Sub() Press(form8.ctlGraphicButton1(0).Controls(0)))
         Finally
-            System.Console.SetOut(console)
-            InDialog(form4, form8.Units, Sub() form4.Option1(0).Checked = True)
+            Units(form4.Option1(0))
         End Try
-        Dim report = output.ToString()
         Assert.Contains("!R8C2=" & G_Cal_Model & " x 1 unit", report)
         Assert.Contains("!R15C2=" & form8.Label13(1).Text & "(°F)", report)
         Assert.Contains("!R15C3=" & outdoor & Environment.NewLine, report)
@@ -189,25 +174,12 @@ Public Class CalculationTests
     <Fact>
     Public Sub DatasheetAndHelp_OpenThePdfWithTheRegisteredViewer()
         Dim form8 = Calculation()
-        Dim got = Path.Combine(Path.GetTempPath(), "calc-viewer.txt")
-        Dim ext = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(".pdf")
-        ext.SetValue("", "lannevio.test.pdf")
-        Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("lannevio.test.pdf\shell\open\command").SetValue("", "sh -c ""echo $0 >> " & got & """ ""%1""")
-        Try
-            Press(form8.ctlGraphicButton1(1).Controls(0))
-            form8.Economical_Calculation_Help.PerformClick()
-            For i = 1 To 50
-                If File.Exists(got) AndAlso File.ReadAllLines(got).Length = 2 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-            Dim lines = File.ReadAllLines(got)
-            Assert.EndsWith(G_Cal_Model & "_" & G_Cal_Hz & ".PDF", lines(0))
-            Assert.EndsWith("Calculation.PDF", lines(1))
-        Finally
-            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("lannevio.test.pdf")
-            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKey(".pdf")
-            File.Delete(got)
-        End Try
+        Dim lines = App.ViewedPdfs(2, Sub()
+                                          Press(form8.ctlGraphicButton1(1).Controls(0))
+                                          form8.Economical_Calculation_Help.PerformClick()
+                                      End Sub)
+        Assert.EndsWith(G_Cal_Model & "_" & G_Cal_Hz & ".PDF", lines(0))
+        Assert.EndsWith("Calculation.PDF", lines(1))
     End Sub
 
     ' The rules of Module4 that the payback rests on.

@@ -25,21 +25,6 @@ Public Class SelectionTests
         Ui.Raise(F2.Text1(index), "OnLeave", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Runs click, answering the modal window (a dialog or a message box) it shows.</summary>
-    Private Sub Modal(ByVal click As Action, ByVal answer As Action(Of Form))
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal AndAlso o.Visible)
-                                   If f IsNot Nothing Then
-                                       timer.Stop()
-                                       answer(f)
-                                   End If
-                               End Sub
-        timer.Start()
-        click()
-        timer.Stop()
-    End Sub
-
     <Fact>
     Public Sub Conditions_ListTheUnitsThatFit_AndAPickShowsItsResults()
         OpenSelection("400")
@@ -87,7 +72,7 @@ Public Class SelectionTests
     Public Sub ModelsMenu_TheChoiceLimitsTheList()
         OpenSelection()
         Dim first = Module1.G_Sele_Model
-        Modal(Sub() F2.Models.PerformClick(),
+        App.Modal(Sub() F2.Models.PerformClick(),
               Sub(f)
                   Dim f1 = App.Forms.Form1
                   f1.Check2(0).CheckState = CheckState.Unchecked
@@ -104,12 +89,12 @@ Public Class SelectionTests
     Public Sub UnitsMenu_SwitchesTheDisplayUnits_AndTheValuesFollow()
         OpenSelection()
         Enter(0, "20")
-        Modal(Sub() F2.Units.PerformClick(), Sub(f)
+        App.Modal(Sub() F2.Units.PerformClick(), Sub(f)
                                                   App.Forms.Form4.Option1(1).Checked = True
                                                   App.Forms.Form4.Command1.PerformClick()
                                               End Sub)
         Assert.Equal("68", F2.Text1(0).Text)
-        Modal(Sub() F2.Units.PerformClick(), Sub(f)
+        App.Modal(Sub() F2.Units.PerformClick(), Sub(f)
                                                   App.Forms.Form4.Option1(0).Checked = True
                                                   App.Forms.Form4.Command1.PerformClick()
                                               End Sub)
@@ -119,7 +104,7 @@ Public Class SelectionTests
     <Fact>
     Public Sub PriceMenu_SavesThePrices_AndTheNextStartReadsThem()
         OpenSelection()
-        Modal(Sub() F2.Price.PerformClick(), Sub(f)
+        App.Modal(Sub() F2.Price.PerformClick(), Sub(f)
                                                   Dim f7 = App.Forms.Form7
                                                   f7.Text1(1).Text = "4321"
                                                   Ui.Raise(f7.Text1(1), "OnLeave", EventArgs.Empty)
@@ -154,7 +139,7 @@ Public Class SelectionTests
         Finally
             Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", Nothing)
         End Try
-        Modal(Sub() F2.Exit_Renamed.PerformClick(), Sub(f) f.DialogResult = DialogResult.OK)
+        App.Modal(Sub() F2.Exit_Renamed.PerformClick(), Sub(f) f.DialogResult = DialogResult.OK)
         Assert.False(F2.Visible)
     End Sub
 
@@ -162,41 +147,21 @@ Public Class SelectionTests
     Public Sub Print_FillsTheSelectionTemplate()
         OpenSelection()
         Dim model = Module1.G_Sele_Model
-        Dim output As New StringWriter()
-        Dim console0 = Console.Out
-        Console.SetOut(output)
-        Try
-            Ui.Press(F2.ctlGraphicButton1(0).Controls(0))
-            F2.Print_Renamed.PerformClick()
-        Finally
-            Console.SetOut(console0)
-        End Try
-        Dim cells = output.ToString().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim report = App.Printed(Sub()
+                                     Ui.Press(F2.ctlGraphicButton1(0).Controls(0))
+                                     F2.Print_Renamed.PerformClick()
+                                 End Sub)
+        Dim cells = report.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(2, cells.Where(Function(c) c.Contains("=" & model & " x")).Count())
     End Sub
 
     <Fact>
     Public Sub Help_OpensTheManualAndTheDatasheetWithTheRegisteredViewer()
-        Dim got = Path.GetFullPath("viewer.txt")
-        IO.File.WriteAllText("viewer.sh", "echo ""$1"" >> " & got)
         OpenSelection()
-        Using ext = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(".pdf"),
-              cmd = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("lanneviotest\shell\open\command")
-            ext.SetValue("", "lanneviotest")
-            cmd.SetValue("", "sh viewer.sh ""%1""")
-        End Using
-        Try
-            F2.LanneVio_Help.PerformClick()
-            Ui.Press(F2.ctlGraphicButton1(1).Controls(0))
-            For i = 1 To 50
-                If IO.File.Exists(got) AndAlso IO.File.ReadAllLines(got).Length = 2 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-        Finally
-            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(".pdf")
-            Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("lanneviotest")
-        End Try
-        Dim lines = IO.File.ReadAllLines(got)
+        Dim lines = App.ViewedPdfs(2, Sub()
+                                          F2.LanneVio_Help.PerformClick()
+                                          Ui.Press(F2.ctlGraphicButton1(1).Controls(0))
+                                      End Sub)
         Assert.EndsWith("LanneVio.PDF", lines(0))
         Assert.EndsWith(Module1.G_Sele_Model & "_" & Module1.G_Sele_Hz & ".PDF", lines(1))
     End Sub

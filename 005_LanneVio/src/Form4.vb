@@ -42,8 +42,8 @@ Partial Public Class Form4
 	
 	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
-		
-		Me.Hide()
+		' Closing ends the dialog (ShowDialog); under Mono a hidden dialog keeps its caller disabled.
+		Me.Close()
 		If mblnBackFlg = False Then
 			Form3.Close()
 		End If
