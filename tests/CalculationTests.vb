@@ -13,12 +13,6 @@ Public Class CalculationTests
         Return App.Forms.Form8
     End Function
 
-    ''' <summary>Types a value into one of Form8's boxes and leaves it, as a user does.</summary>
-    Private Sub Enter(ByVal box As TextBox, ByVal value As String)
-        box.Text = value
-        Raise(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     Private Sub Choose(ByVal combo As ctlGraphicCombo.ctlGraphicCombo, ByVal item As String)
         Dim list As ListBox = combo.Controls.OfType(Of ListBox)().Single()
         list.SelectedIndex = list.Items.IndexOf(item)
@@ -30,7 +24,7 @@ Public Class CalculationTests
         Choose(form8.ctlFrequency, "220V 60Hz")
         Choose(form8.ctlModel(0), "LV-800")
         Choose(form8.ctlModel(1), form8.ctlModel(1).pList(1))
-        Enter(form8.Text1(12), "10")
+        Type(form8.Text1(12), "10")
         Assert.Equal("LV-800", G_Cal_Model)
         Assert.Equal("60", G_Cal_Hz)
         Dim saving = Fix(10 * Outp_Heating.Recoverd / Inp_Heating.Cop * Outp_Heating.OP_Time + 0.5)
@@ -44,16 +38,16 @@ Public Class CalculationTests
     <Fact>
     Public Sub InputCheck_HoldsValuesWithinTheirLimits()
         Dim form8 = Calculation()
-        Enter(form8.Text1(4), "150")
+        Type(form8.Text1(4), "150")
         Assert.Equal("100", form8.Text1(4).Text)
-        Enter(form8.Text1(2), "-60")
+        Type(form8.Text1(2), "-60")
         Assert.Equal("-40", form8.Text1(2).Text)
-        Enter(form8.Text1(14), "")
+        Type(form8.Text1(14), "")
         Assert.Equal("1.5", form8.Text1(14).Text)
         Assert.Equal(1.5, Inp_Heating.Cop)
-        Enter(form8.Text1(4), "50")
-        Enter(form8.Text1(2), "20")
-        Enter(form8.Text1(14), "2")
+        Type(form8.Text1(4), "50")
+        Type(form8.Text1(2), "20")
+        Type(form8.Text1(14), "2")
     End Sub
 
     <Fact>
@@ -72,13 +66,6 @@ Public Class CalculationTests
         form9.Check1.Checked = False
         form9.Text1.Text = "0"
     End Sub
-
-    Private Function Pixels(ByVal image As Image) As String
-        Using stream As New MemoryStream()
-            image.Save(stream, Imaging.ImageFormat.Png)
-            Return System.Convert.ToBase64String(stream.ToArray())
-        End Using
-    End Function
 
     <Fact>
     Public Sub Buttons_ShowPaybackAndSwitchToSelectionAndBack()
@@ -101,7 +88,7 @@ Public Class CalculationTests
         Choose(form8.ctlModel(0), "LV-500")
         Dim notch = form8.ctlModel(1).pList(2)
         Choose(form8.ctlModel(1), notch)
-        Enter(form8.Text1(6), "12")
+        Type(form8.Text1(6), "12")
         Environment.SetEnvironmentVariable("LANNEVIO_FILE_DIALOG_PATH", file)
         Try
             form8.Saveas.PerformClick()
@@ -115,7 +102,7 @@ Public Class CalculationTests
             Assert.Equal("LV-500", form8.ctlModel(0).pText)
             Assert.Equal(notch, G_Cal_Notch)
             Assert.Equal(12S, Inp_Heating.Hour_Day)
-            Enter(form8.Text1(6), "14")
+            Type(form8.Text1(6), "14")
             IO.File.Delete(file & ".cal")
             form8.Save.PerformClick()
             Assert.True(IO.File.Exists(file & ".cal"))
@@ -129,8 +116,7 @@ Public Class CalculationTests
     Private Sub EnterPrice(ByVal form8 As LanneVio.Form8, ByVal price As String)
         Dim form7 = App.Forms.Form7
         App.Modal(Sub() form8.Price.PerformClick(), Sub(f)
-                                                        form7.Text1(0).Text = price
-                                                        Raise(form7.Text1(0), "OnLeave", EventArgs.Empty)
+                                                        Type(form7.Text1(0), price)
                                                         form7.Command1(0).PerformClick()
                                                     End Sub)
     End Sub

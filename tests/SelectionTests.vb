@@ -21,8 +21,7 @@ Public Class SelectionTests
 
     ''' <summary>Types a value in Text1(index) and leaves the box.</summary>
     Private Sub Enter(ByVal index As Integer, ByVal value As String)
-        F2.Text1(index).Text = value
-        Ui.Raise(F2.Text1(index), "OnLeave", EventArgs.Empty)
+        Ui.Type(F2.Text1(index), value)
     End Sub
 
     <Fact>
@@ -53,20 +52,13 @@ Public Class SelectionTests
         OpenSelection()
         Ui.Press(F2.ctlGraphicButton1(3).Controls(0))
         Assert.True(App.Forms.Form3.Visible)
-        Dim before = Chart()
+        Dim before = Ui.Pixels(App.Forms.Form3.Picture1.Image)
         F2.List1.SelectedIndex = F2.List1.Items.Count - 1
         Enter(13, "-10")
-        Assert.NotEqual(before, Chart())
+        Assert.NotEqual(before, Ui.Pixels(App.Forms.Form3.Picture1.Image))
         Ui.Press(F2.ctlGraphicButton1(2).Controls(0))
         Assert.True(App.Forms.Form8.Visible)
     End Sub
-
-    Private Function Chart() As String
-        Using s As New MemoryStream()
-            App.Forms.Form3.Picture1.Image.Save(s, Imaging.ImageFormat.Png)
-            Return System.Convert.ToBase64String(s.ToArray())
-        End Using
-    End Function
 
     <Fact>
     Public Sub ModelsMenu_TheChoiceLimitsTheList()
@@ -106,8 +98,7 @@ Public Class SelectionTests
         OpenSelection()
         App.Modal(Sub() F2.Price.PerformClick(), Sub(f)
                                                   Dim f7 = App.Forms.Form7
-                                                  f7.Text1(1).Text = "4321"
-                                                  Ui.Raise(f7.Text1(1), "OnLeave", EventArgs.Empty)
+                                                  Ui.Type(f7.Text1(1), "4321")
                                                   f7.Command1(0).PerformClick()
                                               End Sub)
         Assert.Equal(4321, Module3.Price_Data(2).Price)

@@ -18,4 +18,18 @@ Public Module Ui
         Raise(target, "OnClick", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Types value into a box and leaves it, as a user does.</summary>
+    Public Sub Type(ByVal box As Control, ByVal value As String)
+        box.Text = value
+        Raise(box, "OnLeave", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A picture as text, to tell whether a chart was drawn again differently.</summary>
+    Public Function Pixels(ByVal image As Image) As String
+        Using stream As New IO.MemoryStream()
+            image.Save(stream, Imaging.ImageFormat.Png)
+            Return System.Convert.ToBase64String(stream.ToArray())
+        End Using
+    End Function
+
 End Module
