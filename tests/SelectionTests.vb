@@ -134,16 +134,25 @@ Public Class SelectionTests
         Assert.False(F2.Visible)
     End Sub
 
+    ''' <summary>Button 0 prints the heater layout (sheet 1), the Print menu the no-heater one
+    ''' (sheet 2); each supply air block gives its humidity rows their own units.</summary>
     <Fact>
     Public Sub Print_FillsTheSelectionTemplate()
         OpenSelection()
         Dim model = Module1.G_Sele_Model
-        Dim report = App.Printed(Sub()
-                                     Ui.Press(F2.ctlGraphicButton1(0).Controls(0))
-                                     F2.Print_Renamed.PerformClick()
-                                 End Sub)
-        Dim cells = report.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.Equal(2, cells.Where(Function(c) c.Contains("=" & model & " x")).Count())
+        F2.optInletHeater(0).Checked = True
+        Dim heater = App.Printed(Sub() Ui.Press(F2.ctlGraphicButton1(0).Controls(0)))
+        F2.optInletHeater(1).Checked = True
+        Dim noHeater = App.Printed(Sub() F2.Print_Renamed.PerformClick())
+        For Each report In {heater, noHeater}
+            Assert.Contains("!R8C2=" & model & " x", report)
+        Next
+        For Each cell In {"Sheet1!R35C2=Relative humidity(%)", "Sheet1!R36C2=Absolute humidity(g/kg')",
+                          "Sheet1!R20C5=Relative humidity(%)", "Sheet1!R21C5=Absolute humidity(g/kg')"}
+            Assert.Contains(cell, heater)
+        Next
+        Assert.Contains("Sheet2!R30C2=Relative humidity(%)", noHeater)
+        Assert.Contains("Sheet2!R31C2=Absolute humidity(g/kg')", noHeater)
     End Sub
 
     <Fact>

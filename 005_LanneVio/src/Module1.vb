@@ -2583,8 +2583,8 @@ SKIP_SELECT:
                 End If
                 objApp.mSetData(lngRow - 1, lngCol, ppMyStr & Caption_Change2("Supply air (SA)"))
                 objApp.mSetData(lngRow, lngCol, Form2.Label6(11).Text & Form2.Label6(0).Text)
-                objApp.mSetData(lngRow + 1, lngCol, Form2.Label6(13).Text & Form2.Label6(1).Text)
-                objApp.mSetData(lngRow + 2, lngCol, Form2.Label6(12).Text & Form2.Label6(2).Text)
+                objApp.mSetData(lngRow + 1, lngCol, Form2.Label6(13).Text & Form2.Label6(2).Text)
+                objApp.mSetData(lngRow + 2, lngCol, Form2.Label6(12).Text & Form2.Label6(1).Text)
                 objApp.mSetData(lngRow + 3, lngCol, Form2.Label6(14).Text & Form2.Label6(3).Text)
 
             Case Module1.enmPP.SA_2 'Change Air
@@ -2592,7 +2592,7 @@ SKIP_SELECT:
                 objApp.mSetData(lngRow - 1, lngCol, ppMyStr & Caption_Change2("Supply air after After heater (SA')"))
                 objApp.mSetData(lngRow, lngCol, Form2.Label13(15).Text & Form2.Label13(16).Text)
                 objApp.mSetData(lngRow + 1, lngCol, Form2.Label6(20).Text & Form2.Label6(21).Text)
-                objApp.mSetData(lngRow + 2, lngCol, Form2.Label6(12).Text & Form2.Label6(2).Text)
+                objApp.mSetData(lngRow + 2, lngCol, Form2.Label6(12).Text & Form2.Label6(1).Text)
                 objApp.mSetData(lngRow + 3, lngCol, Form2.Label13(24).Text & Form2.Label10(11).Text)
         End Select
     End Sub
