@@ -121,6 +121,21 @@ Public Class CalculationTests
                                                     End Sub)
     End Sub
 
+    ''' <summary>Each combo's drop-down button lies within it once the form is shown (the form's
+    ''' AutoScale moves the combo's own children no more), and a press on it opens the list.</summary>
+    <Fact>
+    Public Sub Combos_OpenFromTheButtonAtTheirRightEnd()
+        Dim form8 = Calculation()
+        For Each combo In {form8.ctlFrequency, form8.ctlModel(0), form8.ctlModel(1)}
+            Dim button As PictureBox = combo.Controls.OfType(Of PictureBox)().Single()
+            Assert.Equal(combo.ClientSize.Width, button.Right)
+            Dim closed = combo.Height
+            Press(button)
+            Assert.True(combo.Height > closed, combo.Name & " did not open")
+            combo.mCloseList()
+        Next
+    End Sub
+
     <Fact>
     Public Sub UnitsAndPriceMenus_OpenTheirWindows()
         Dim form8 = Calculation()

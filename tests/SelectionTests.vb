@@ -67,6 +67,7 @@ Public Class SelectionTests
         App.Modal(Sub() F2.Models.PerformClick(),
               Sub(f)
                   Dim f1 = App.Forms.Form1
+                  Assert.True(Ui.ShowsText(f1.Label23(1)), "the model names are covered")
                   f1.Check2(0).CheckState = CheckState.Unchecked
                   For i = 1 To 8
                       If f1.Label23(i).Text = first Then f1.Check2(i).CheckState = CheckState.Unchecked
@@ -99,6 +100,11 @@ Public Class SelectionTests
         App.Modal(Sub() F2.Price.PerformClick(), Sub(f)
                                                   Dim f7 = App.Forms.Form7
                                                   Ui.Type(f7.Text1(1), "4321")
+                                                  For i = 1 To 3
+                                                      f7.NumericUpDown1.UpButton()
+                                                  Next
+                                                  Assert.Equal(3S, Module3.Price_Data(0).Def1_Percent)
+                                                  Assert.True(Ui.ShowsText(f7.NumericUpDown1, f7.NumericUpDown1.Width \ 2), "the percentage is blank")
                                                   f7.Command1(0).PerformClick()
                                               End Sub)
         Assert.Equal(4321, Module3.Price_Data(2).Price)

@@ -24,6 +24,23 @@ Public Module Ui
         Raise(box, "OnLeave", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Whether the screen shows anything dark, such as text, in the control's first width
+    ''' pixels (all of it by default): what a user sees there, with whatever covers it.</summary>
+    Public Function ShowsText(ByVal target As Control, Optional ByVal width As Integer = 0) As Boolean
+        Application.DoEvents()
+        Dim place As Rectangle = target.RectangleToScreen(target.ClientRectangle)
+        If width > 0 Then place.Width = width
+        Using shot As New Bitmap(place.Width, place.Height), g As Graphics = Graphics.FromImage(shot)
+            g.CopyFromScreen(place.Location, Point.Empty, place.Size)
+            For x = 0 To shot.Width - 1
+                For y = 0 To shot.Height - 1
+                    If shot.GetPixel(x, y).GetBrightness() < 0.4 Then Return True
+                Next
+            Next
+        End Using
+        Return False
+    End Function
+
     ''' <summary>A picture as text, to tell whether a chart was drawn again differently.</summary>
     Public Function Pixels(ByVal image As Image) As String
         Using stream As New IO.MemoryStream()

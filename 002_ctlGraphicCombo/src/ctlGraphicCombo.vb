@@ -91,6 +91,16 @@ Public Class ctlGraphicCombo
         Me.DoubleBuffered = True
     End Sub
 
+    ''' <summary>
+    ''' ResizeEvent lays the children out for the control's size, so a host's AutoScale scales
+    ''' the control alone: scaled once more, they would move past its right edge.
+    ''' </summary>
+    Protected Overrides ReadOnly Property ScaleChildren() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
     Private Sub ctlGraphicCombo_Resize(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Resize
         ResizeEvent()
     End Sub

@@ -352,6 +352,7 @@ Partial Class Form1
 		Me._Label5_5.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me._Label5_5.Size = New System.Drawing.Size(0, 15)
 		Me._Label5_5.TabIndex = 8
+		Me._Label5_5.Visible = False
 		'
 		'Label24
 		'

@@ -1368,7 +1368,7 @@ Partial Class Form7
 		Me.NumericUpDown1.Name = "NumericUpDown1"
 		Me.NumericUpDown1.Size = New System.Drawing.Size(45, 21)
 		Me.NumericUpDown1.TabIndex = 42
-		Me.NumericUpDown1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.NumericUpDown1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		Me.NumericUpDown1.Value = New Decimal(New Integer() {100, 0, 0, 0})
 		'
 		'NumericUpDown2
@@ -1379,7 +1379,7 @@ Partial Class Form7
 		Me.NumericUpDown2.Name = "NumericUpDown2"
 		Me.NumericUpDown2.Size = New System.Drawing.Size(45, 21)
 		Me.NumericUpDown2.TabIndex = 44
-		Me.NumericUpDown2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.NumericUpDown2.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		Me.NumericUpDown2.Value = New Decimal(New Integer() {100, 0, 0, 0})
 		'
 		'Form7
