@@ -34,6 +34,16 @@ Public Class SelectionTests
         Assert.True(CDbl(F2.Label23(0).Text) > 0, "temperature efficiency of the pick")
         Enter(6, "30000")
         Assert.DoesNotContain(fits.Last(), F2.List1.Items.Cast(Of String)())
+        ' A demand of 54 or less lists a small unit (class 0, notch 2) as one unit.
+        Dim r = Array.FindIndex(Module3.Unit_Data, Function(u) u.CheckFG AndAlso u.Hz = Module1.Def_Hz AndAlso u.PowerSupplyV = CDbl(Module1.Def_PowerSupply))
+        Dim unit = Module3.Unit_Data(r)
+        Try
+            Module3.Unit_Data(r).Bunrui = "0" : Module3.Unit_Data(r).Notch = "2"
+            Enter(6, "50")
+            Assert.Contains(F2.List1.Items.Cast(Of String)(), Function(s) s.StartsWith(unit.Model & " x 1unit , """ & unit.NotchName & """"))
+        Finally
+            Module3.Unit_Data(r) = unit
+        End Try
     End Sub
 
     <Fact>
@@ -87,7 +97,11 @@ Public Class SelectionTests
                                                   App.Forms.Form4.Command1.PerformClick()
                                               End Sub)
         Assert.Equal("68", F2.Text1(0).Text)
+        Dim humidity = F2.Label16(1).Text
         App.Modal(Sub() F2.Units.PerformClick(), Sub(f)
+                                                  App.Forms.Form4.Option4(2).Checked = True
+                                                  Assert.Equal(humidity, F2.Label16(1).Text)
+                                                  App.Forms.Form4.Option4(0).Checked = True
                                                   App.Forms.Form4.Option1(0).Checked = True
                                                   App.Forms.Form4.Command1.PerformClick()
                                               End Sub)

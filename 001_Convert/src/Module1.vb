@@ -70,6 +70,7 @@ Module Module1
         ' The file name is relative, so it is looked up in the current working directory, unlike
         ' the .lng files, which are found under the application folder.
         lngFile = New System.IO.StreamReader(ConvertFname, System.Text.Encoding.GetEncoding("utf-8"))
+        Try
         MyRec = lngFile.ReadLine
         ' Slot 0 is left empty and entries fill 1 to Convert_Data_Max, so three lines in the file
         ' give indices 1, 2 and 3 with Convert_Data_Max = 3.
@@ -89,6 +90,9 @@ Module Module1
             Convert_Data(Convert_Data_Max).N_Language = BufArray(1)
             MyRec = lngFile.ReadLine
         End While
+        Finally
+            lngFile.Close()
+        End Try
     End Sub
     Public Sub Get_ConvertLang()
         Dim Counter As Short
