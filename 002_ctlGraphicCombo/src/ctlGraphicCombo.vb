@@ -152,11 +152,13 @@ Public Class ctlGraphicCombo
         End Get
         Set(ByVal value As Short)
             ' -1 clears the selection; the Else branch then empties the text.
+            Dim oldIndex As Integer = List1.SelectedIndex
             List1.SelectedIndex = value
             If ((List1.SelectedIndex >= 0) And (List1.SelectedIndex <= List1.Items.Count - 1)) Then
                 Text1.Text = ListBoxHelper.GetItemString(List1, List1.SelectedIndex)
-                ' Handlers receive Nothing as EventArgs here.
-                RaiseEvent Click(Me, Nothing)
+                ' A changed index already raised Click from SelectedIndexChanged. Handlers receive
+                ' Nothing as EventArgs here.
+                If oldIndex = List1.SelectedIndex Then RaiseEvent Click(Me, Nothing)
             Else
                 Text1.Text = Nothing
             End If
