@@ -79,9 +79,21 @@ Public Class ctlGraphicButton
             Handles PicButton.Click
         RaiseEvent Click(Me, Nothing)
     End Sub
-    Private Sub PicButton_GotFocus()
+    Private Sub PicButton_GotFocus() Handles PicButton.GotFocus
         mvarFState = 1
         mDraw()
+    End Sub
+    Private Sub PicButton_KeyDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) _
+            Handles PicButton.KeyDown
+        Dim Keycode As Short = CShort(eventArgs.KeyCode)
+        Dim Shift As Short = CShort(CInt(eventArgs.Modifiers) \ &H10000)
+        PicButton_KeyDown(Keycode, Shift)
+    End Sub
+    Private Sub PicButton_KeyUpEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) _
+            Handles PicButton.KeyUp
+        Dim Keycode As Short = CShort(eventArgs.KeyCode)
+        Dim Shift As Short = CShort(CInt(eventArgs.Modifiers) \ &H10000)
+        PicButton_KeyUp(Keycode, Shift)
     End Sub
     Private Sub PicButton_KeyDown(ByRef Keycode As Short, ByRef Shift As Short)
         If Keycode = System.Windows.Forms.Keys.Space Or Keycode = System.Windows.Forms.Keys.Return Then
@@ -96,7 +108,7 @@ Public Class ctlGraphicButton
             RaiseEvent Click(Me, Nothing)
         End If
     End Sub
-    Private Sub PicButton_LostFocus()
+    Private Sub PicButton_LostFocus() Handles PicButton.LostFocus
         mvarFState = 0
         mDraw()
     End Sub
@@ -177,7 +189,9 @@ Public Class ctlGraphicButton
 
             ' PicButton keeps this bitmap, so the Finally only drops the local reference and must
             ' not dispose it.
+            Dim oldPic As System.Drawing.Image = PicButton.Image
             PicButton.Image = bmpPic
+            If Not oldPic Is Nothing Then oldPic.Dispose()
             g.Dispose()
         Catch ex As System.Exception
         Finally
