@@ -25,7 +25,7 @@ Public Class ControlsTests
         Press(picture, picture.Height - 1)
         Press(picture, picture.Height - 1)
         Assert.Equal("0", spin.pValue)
-        Assert.Equal(5, changes)
+        Assert.Equal(3, changes)
     End Sub
 
     <Fact>

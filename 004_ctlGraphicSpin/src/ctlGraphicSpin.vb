@@ -107,10 +107,11 @@ Partial Public Class ctlGraphicSpin
     End Property
 
     Private Sub PicSpinButton_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles PicSpinButton.MouseDown
+        Dim oldValue As Integer = mvarValue
         Me.PicSpinButton_MouseDownEvent(0, 0, eventArgs.X, eventArgs.Y)
         ' Change is raised after the press has applied its step, so handlers read the updated
         ' value.
-        RaiseEvent Change(Me, eventArgs)
+        If mvarValue <> oldValue Then RaiseEvent Change(Me, eventArgs)
     End Sub
 
     ''' <summary>
