@@ -97,7 +97,7 @@ Public Class Converter2
     Public Shared Function mGetDelimiterMark() As String
         ' Assumes the currency text ends in three digits after the group separator. For example,
         ' "¥1,000" yields ",".
-        Dim result As String = 1000.ToString("C")
+        Dim result As String = 1000.ToString("C0")
         Return result.Substring(result.Length - 4, 1)
     End Function
 End Class
