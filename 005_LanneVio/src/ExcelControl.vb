@@ -796,7 +796,11 @@ Public Class ExcelControl
     Public Sub mClose()
         Try
             ' False closes without saving and without prompting.
-            xlBook.Close(False)
+            Try
+                xlBook.Close(False)
+            Catch ex As Exception
+                '何もしない
+            End Try
             '終了
             xlApp.Quit()
         Catch ex As Exception
