@@ -288,7 +288,7 @@ Public Class ExcelMyControl
         xlRange = xlCells(row, col)
         ' FontStyle.ToString gives names such as "Bold" or "Italic"; a combined flag value gives
         ' "Bold, Italic".
-        xlRange.Font.FontStyle = FontStyle.ToString
+        xlRange.Font.FontStyle = FontStyle.ToString.Replace(",", "")
 
         ReleaseObject(xlCells)
         ReleaseObject(xlRange)
@@ -315,8 +315,6 @@ Public Class ExcelMyControl
             ' The formula must be written in R1C1 notation. One formula is written to every cell
             ' of the range, so relative references resolve per cell.
             xlRange.FormulaR1C1 = Formula
-
-        Catch ex As Exception
 
         Finally
             ReleaseObject(Range1)
@@ -807,8 +805,6 @@ Public Class ExcelMyControl
             Range2 = xlCells(r2, c2)
             xlRange = xlCells.Range(Range1, Range2)
             xlRange.Value = value
-
-        Catch ex As Exception
 
         Finally
             ReleaseObject(Range1)
