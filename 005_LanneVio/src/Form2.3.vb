@@ -425,6 +425,7 @@ Partial Public Class Form2
 	Private Sub ctlFrequencyCbo_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles ctlFrequencyCbo.Click
 		Panel1.SuspendLayout()
 		mFrequencyCbo_Change()
+		Panel1.ResumeLayout()
 	End Sub
 	
 	''' <summary>
