@@ -295,6 +295,8 @@ Partial Class Form2
         Catch ex As Exception
             Call mOutputDebugLog("[Data_Open]", "Err:" + ex.Message)
             SetOk = False
+            MsgBox("Cannot Open The File", MsgBoxStyle.Exclamation)
+            Exit Sub
 
         Finally
             FileClose(Num)
