@@ -97,6 +97,15 @@ Public Class SelectionTests
                                                   App.Forms.Form4.Command1.PerformClick()
                                               End Sub)
         Assert.Equal("68", F2.Text1(0).Text)
+        ' 0 °F is below -9.9 °C, so the required pre-heater needs some wattage.
+        Dim outdoor = F2.Text1(13).Text
+        F2.optPreHeater(0).Checked = True
+        F2.optInletHeater(0).Checked = True
+        Enter(13, "0")
+        Enter(12, "0")
+        Assert.True(CDbl(F2.Text1(12).Text) > 0, "no heater wattage at 0 °F")
+        F2.optInletHeater(1).Checked = True
+        Enter(13, outdoor)
         Dim humidity = F2.Label16(1).Text
         App.Modal(Sub() F2.Units.PerformClick(), Sub(f)
                                                   App.Forms.Form4.Option4(2).Checked = True

@@ -156,9 +156,11 @@ Partial Public Class Form2
 
 			FilePut((j), NochCheck, -1, False, False)
 		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
+			Exit Sub
 		Finally
-			' The handle is closed whether or not a write throws; the exception itself is
-			' discarded.
+			' The handle is closed whether or not a write throws; a failed write is reported
+			' and leaves the change flag set.
 			FileClose(j)
 		End Try
 
@@ -393,14 +395,14 @@ Partial Public Class Form2
 			lngMinValue = 0
 			If optInletHeater(0).Checked = True Then
 				If Label22(0).Text <> "" Then
-					If CDbl(Text1(13).Text) < -9.9 Then
+					If Temperature_Restore(CDbl(Text1(13).Text)) < -9.9 Then
 						dblDeltaT = Math.Abs(Temperature_Restore(CDbl(Text1(13).Text)) + 9.9)
 						' Example: airflow 100 and outdoor -20 give a delta of 10.1, so 100 * 1.2
 						' * 0.24 * 10.1 / 860 * 1000 = 338.2, truncated to 338 W.
 						lngMinValue = Fix(Airflow_Restore(CDbl(Label22(0).Text)) * 1.2 * 0.24 * dblDeltaT / 860 * 1000)
 					End If
 					' When this holds, it overrides the minimum set just above.
-					If CalcOA2Temp() >= -9.9 And CalcOA2Temp() >= CDbl(Text1(13).Text) Then
+					If CalcOA2Temp() >= -9.9 And CalcOA2Temp() >= Temperature_Restore(CDbl(Text1(13).Text)) Then
 						dblDeltaT = Math.Abs(Temperature_Restore(CDbl(Text1(13).Text)) - CalcOA2Temp())
 						lngMinValue = Fix(Airflow_Restore(CDbl(Label22(0).Text)) * 1.2 * 0.24 * dblDeltaT / 860 * 1000)
 					End If
