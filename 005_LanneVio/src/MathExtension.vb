@@ -10,17 +10,14 @@ Public Class MathExtension
     Public Shared Function mToRoundUp(dValue As Double, iDigits As Integer) As Double
         ' Abs makes a negative digit count round at the same places as the positive one.
         Dim dCoef As Double = Pow(10, Abs(iDigits))
+        ' Decimal keeps an exact value exact, so 1.1 at 2 digits stays 1.1.
         If dValue > 0 Then
-            ' Adding 0.9 of one step before Floor rounds up. For example, 1.21 at 1 digit becomes
-            ' 1.30, which gives 1.3. Negative values move away from zero, so -1.21 gives -1.3.
-            dValue += (0.9 / dCoef)
-        Else
-            If dValue < 0 Then
-                dValue -= (0.9 / dCoef)
-            End If
+            ' Ceiling rounds up. For example, 1.201 at 1 digit gives 1.3.
+            Return Ceiling(CDec(dValue) * CDec(dCoef)) / dCoef
         End If
 
-        Return Floor(dValue * dCoef) / dCoef
+        ' Negative values move away from zero, so -1.21 gives -1.3 and -1.2 stays -1.2.
+        Return Floor(CDec(dValue) * CDec(dCoef)) / dCoef
     End Function
 
     ''' <summary>
