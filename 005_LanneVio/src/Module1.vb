@@ -1087,6 +1087,7 @@ HE:
                         .Label14(1).Text = (Temperature_Change(SSAV.Temperature)).ToString
 
                         SSAV.AbsoluteHumidity_n = mToDouble(Of String)(Form2.Label15(5).Text)
+                        If Module_ALL.GT_Enthalpy = 2 Then SSAV.AbsoluteHumidity_n = SSAV.AbsoluteHumidity_n * 1000
                         Form2.Label15(1).Text = Form2.Label15(5).Text
 
                         Form2.Label16(1).Text = Module_ALL.R_Humidity(SSAV.Temperature, SSAV.AbsoluteHumidity_n).ToString("#####0")
@@ -1224,6 +1225,7 @@ HE:
         Dim penDiagram1, penDiagram2, penDiagram3 As Pen
 
         Dim disp_Diagram As Bitmap, CDiagrarm As Bitmap
+        Dim oldImage As Image
 
         Dim g As Graphics
         Dim g1 As Graphics
@@ -1261,6 +1263,8 @@ HE:
 
             ' Both are replaced by empty, transparent bitmaps of the box size. Only bmpDiagram0
             ' keeps the base chart drawn by Disp_Diagram_Init.
+            CDiagrarm.Dispose()
+            disp_Diagram.Dispose()
             CDiagrarm = New Bitmap(.Width, .Height)
             disp_Diagram = New Bitmap(.Width, .Height)
 
@@ -1270,7 +1274,9 @@ HE:
             g = Graphics.FromImage(disp_Diagram)
 
             'コピー元を消去
+            oldImage = .Image
             .Image = Nothing
+            oldImage.Dispose()
             ' Lines go through g, which maps chart units to pixels; F3_DrawLine negates y so
             ' values grow upward. Text and dots go through g1, which has no transform;
             ' F3_DrawStringTitle and F3_DrawEllipse position them.
@@ -1419,11 +1425,15 @@ HE:
             g2 = Graphics.FromImage(bmpDiagram0)
 
             g2.DrawImage(CDiagrarm, 0, 0)
+            oldImage = .Image
             .Image = Nothing
             .Image = bmpDiagram0
+            oldImage.Dispose()
             g2.Dispose()
             g1.Dispose()
             g.Dispose()
+            CDiagrarm.Dispose()
+            disp_Diagram.Dispose()
             penDiagram1.Dispose()
             penDiagram2.Dispose()
             penDiagram3.Dispose()
@@ -1548,6 +1558,7 @@ HE:
         Dim br As Brush
         Dim s_y1 As Double
         Dim disp_Diagram, CDiagrarm As Bitmap
+        Dim oldImage As Image
         Dim RitucodeX, RitucodeY, OAX, OAY As Double
         Dim Dcnt As Integer
         Dim Lp As Double
@@ -1569,7 +1580,9 @@ HE:
             CDiagrarm = New Bitmap(.Width, .Height)
             g = Graphics.FromImage(disp_Diagram)
             g2 = Graphics.FromImage(CDiagrarm)
+            oldImage = .Image
             .Image = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             'コピー元を消去
             br = New SolidBrush(Con.BackColor)
@@ -1764,6 +1777,7 @@ HE:
 
             br.Dispose()
             g2.Dispose()
+            CDiagrarm.Dispose()
             g.Dispose()
             penDiagram1.Dispose()
             penDiagram2.Dispose()
@@ -1871,6 +1885,7 @@ HE:
                 ' here.
                 If (54 >= W_Total_supply_air) And (mToDouble(Of String)(Unit_Data(rCnt).Bunrui) = 0) And ((Unit_Data(rCnt).Notch = "2") Or (Unit_Data(rCnt).Notch = "12")) Then
 
+                    W_RealOAV = 1
                     listindex = listindex + 1
                     LanneVio.Form2.List2.Items.Add(W_RealOAV.ToString("00") & listindex.ToString("00") & Unit_Data(rCnt).Model & " x" & Right(Space(2) & W_RealOAV.ToString("#0"), 2) & "unit , " & """" & Unit_Data(rCnt).NotchName & """")
                     mOutputDebugLog("[List2-Add-1]", W_RealOAV.ToString("00") & listindex.ToString("00") & Unit_Data(rCnt).Model & " x" & Right(Space(2) & W_RealOAV.ToString("#0"), 2) & "unit , " & """" & Unit_Data(rCnt).NotchName & """")
