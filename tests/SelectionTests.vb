@@ -132,6 +132,20 @@ Public Class SelectionTests
                                               End Sub)
         Assert.Equal(4321, Module3.Price_Data(2).Price)
         Assert.Contains(Module3.Price_Data(2).Model.Trim() & "=4321", App.RunChild("price"))
+        ' Records are found by model name, also after the one that is last in the file.
+        Dim keep = CType(Module3.Price_Data.Clone(), Module3.Price_DEF())
+        Try
+            Module3.Price_Data(1) = keep(Module3.Model_Max) : Module3.Price_Data(Module3.Model_Max) = keep(1)
+            IO.File.Delete(Module3.PriceFName)
+            Module3.Save_Price_Data()
+            Module3.Price_Data = CType(keep.Clone(), Module3.Price_DEF())
+            Module3.Price_Data(2).Price = 0
+            Module3.Init_Price_Data()
+            Assert.Equal(4321, Module3.Price_Data(2).Price)
+        Finally
+            Module3.Price_Data = keep
+            Module3.Save_Price_Data()
+        End Try
     End Sub
 
     <Fact>

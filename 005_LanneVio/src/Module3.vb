@@ -339,6 +339,7 @@ Module Module3
                     End If
                 Else
                     J = 1
+                    Seek(Pfnum, 1)
 
                     While EOF(Pfnum) = False
 
@@ -588,6 +589,7 @@ Module Module3
 
             linetxt = fw.ReadLine
         Loop
+        fw.Close()
     End Sub
 
 End Module
