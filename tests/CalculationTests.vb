@@ -202,7 +202,7 @@ Public Class CalculationTests
         Costs(300000D, 0D, 10000D)
         G_Cal_PaybackYear = 7
         Payback_Cal()
-        Assert.Equal(7, G_Cal_PaybackYear)
+        Assert.Equal(31, G_Cal_PaybackYear)
     End Sub
 
     <Fact>

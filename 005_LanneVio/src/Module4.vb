@@ -470,8 +470,10 @@ Module Module4
         ' which Disp_Diagram_InitF10 does.
         myEI_Graphics.DrawImage(myGraph_BMP, 0, 0)
 
+        Dim myOld_Image As Image = p.Image
         p.Image = Nothing
         p.Image = myEI_BMP
+        myOld_Image.Dispose()
         myEI_Graphics.Dispose()
         myEI_Graphics = Nothing
 
@@ -484,12 +486,16 @@ Module Module4
         '----------------------------------
 
         myEI_Graphics.DrawImage(myAC_BMP, 0, 0)
+        myOld_Image = p.Image
         p.Image = Nothing
         p.Image = myEI_BMP
+        myOld_Image.Dispose()
 
         myEI_Graphics.Dispose()
         myAC_Graphics.Dispose()
         myGraph_Graphics.Dispose()
+        myAC_BMP.Dispose()
+        myGraph_BMP.Dispose()
 
         myHatchStyle_Su.Dispose()
         myPen.Dispose()
@@ -535,7 +541,9 @@ Module Module4
         myEI_BMP = New Bitmap(p.Image)
         Dim myEI_Graphics As Graphics = Graphics.FromImage(myEI_BMP)
 
+        Dim myOld_Image As Image = p.Image
         p.Image = Nothing
+        myOld_Image.Dispose()
 
         Cal_X = p.Width / (F9XL_Width + F9X_MIN + F9X_MAX + F9XR_Width)
         Cal_Y = p.Height / (F9YT_Height + F9Y_MIN + F9Y_MAX + F9YB_Height)
@@ -672,7 +680,9 @@ Module Module4
         myEI_Graphics = Graphics.FromImage(myEI_BMP)
 
 
+        Dim myOld_Image As Image = p.Image
         p.Image = Nothing
+        If myOld_Image IsNot Nothing Then myOld_Image.Dispose()
 
         Cal_X = p.Width / (F9XL_Width + F9X_MIN + F9X_MAX + F9XR_Width)
         Cal_Y = p.Height / (F9YT_Height + F9Y_MIN + F9Y_MAX + F9YB_Height)
@@ -839,7 +849,9 @@ Module Module4
 
         myEI_Graphics = Graphics.FromImage(myEI_BMP)
         myAC_Graphics = Graphics.FromImage(myBMP)
+        Dim myOld_Image As Image = p.Image
         p.Image = Nothing
+        If myOld_Image IsNot Nothing Then myOld_Image.Dispose()
         myBrush_W = New SolidBrush(Con.BackColor)
         myEI_Graphics.FillRectangle(myBrush_W, New Rectangle(0, 0, p.Width, p.Height))
 
@@ -986,6 +998,7 @@ Module Module4
         myBrush_W.Dispose()
         myAC_Graphics.Dispose()
         myEI_Graphics.Dispose()
+        myBMP.Dispose()
         MyPen.Dispose()
         MyPen_B.Dispose()
 
@@ -1115,7 +1128,7 @@ Module Module4
                 If GT_Airflow = 0 Then
                     .Text1(0).Text = CType(Fix(G_Cal_SAV + 0.5), Double).ToString
                 Else
-                    .Text1(0).Text = Fix(Airflow_Change(CType(G_Cal_SAV + 0.5, Double))).ToString
+                    .Text1(0).Text = Fix(Airflow_Change(CType(G_Cal_SAV, Double)) + 0.5).ToString
                 End If
             End If
         End With
@@ -1538,7 +1551,7 @@ Exit_Sub:
         ' The conventional case supplies outdoor air unchanged.
         Outp_Heating.Vent_Air_Temp = Inp_Heating.Out_Temp
         Outp_Heating.Vent_Air_Enthalpy = Outp_Heating.Out_Enthalpy
-        Outp_Heating.Vent_Air_RH = Inp_Heating.In_RH
+        Outp_Heating.Vent_Air_RH = Inp_Heating.Out_RH
 
         Enthalpy_Cooling_OUT = Fix(X_Humidity(Inp_Cooling.Out_Temp, Inp_Cooling.Out_RH / 100) * 1000 * 10 + 0.5) / 10
         Enthalpy_Cooling_IN = Fix(X_Humidity(Inp_Cooling.In_Temp, Inp_Cooling.In_RH / 100) * 1000 * 10 + 0.5) / 10
@@ -1569,7 +1582,7 @@ Exit_Sub:
         Outp_Cooling.Exch_Air_RH = R_Humidity(Outp_Cooling.Exch_Air_Temp, DP)
         Outp_Cooling.Vent_Air_Temp = Inp_Cooling.Out_Temp
         Outp_Cooling.Vent_Air_Enthalpy = Outp_Cooling.Out_Enthalpy
-        Outp_Cooling.Vent_Air_RH = Inp_Cooling.In_RH
+        Outp_Cooling.Vent_Air_RH = Inp_Cooling.Out_RH
     End Sub
     ''' <summary>
     ''' Airflow of one unit at static pressure G_Cal_SSP, read from a fourth-order curve with
@@ -1609,11 +1622,12 @@ Exit_Sub:
         Dim Y_Price3 As Decimal
 
         i = 0
+        G_Cal_PaybackYear = 31
         '/*******Original**********/
 
         Do
             ' If any of the three yearly costs is zero the loop exits before its first pass, and
-            ' G_Cal_PaybackYear keeps its previous value. Form9_Change sets all three to zero
+            ' G_Cal_PaybackYear stays at 31. Form9_Change sets all three to zero
             ' whenever either COP is zero.
             If G_Cal_EleCost = 0 Then Exit Do '?d?·¿????Æz
             If G_Cal_EleCost1 = 0 Then Exit Do '?d?·¿????Æz
