@@ -108,6 +108,8 @@ Public Class SelectionTests
         Enter(13, outdoor)
         Dim humidity = F2.Label16(1).Text
         App.Modal(Sub() F2.Units.PerformClick(), Sub(f)
+                                                  App.Forms.Form4.Option4(1).Checked = True
+                                                  Assert.Equal("(kcal/kg)", F2.Label6(3).Text)
                                                   App.Forms.Form4.Option4(2).Checked = True
                                                   Assert.Equal(humidity, F2.Label16(1).Text)
                                                   App.Forms.Form4.Option4(0).Checked = True

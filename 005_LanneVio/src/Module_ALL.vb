@@ -740,7 +740,7 @@ JIGEN:
                     Else
                         If GT_Enthalpy = 1 Then
 
-                            Form2.Label6(3).Text = "(kJ/kg)"
+                            Form2.Label6(3).Text = "(kcal/kg)"
                             Form2.Label10(3).Text = "(kcal/kg)"
 
                             Form2.Label10(10).Text = "(kcal/kg)"
