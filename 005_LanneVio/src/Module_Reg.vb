@@ -23,7 +23,7 @@ Module Module_Reg
     Public Const READ_CONTROL As Integer = &H20000
     Public Const SYNCHRONIZE As Integer = &H100000
     Public Const STANDARD_RIGHTS_READ As Integer = (READ_CONTROL)
-    Public Const KEY_READ As Boolean = ((STANDARD_RIGHTS_READ Or KEY_QUERY_VALUE Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY) And (Not SYNCHRONIZE))
+    Public Const KEY_READ As Integer = ((STANDARD_RIGHTS_READ Or KEY_QUERY_VALUE Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY) And (Not SYNCHRONIZE))
 
     Public Const ERROR_SUCCESS As Short = 0
     Public Const REG_SZ As Short = 1
@@ -40,7 +40,7 @@ Module Module_Reg
         '拡張子を取得する
         Dim Extent As String
         Extent = System.IO.Path.GetExtension(FName)
-        If Extent.Substring(0, 1) <> "." Then
+        If Not Extent.StartsWith(".") Then
             Extent = "." & Extent
         End If
 
@@ -65,7 +65,7 @@ Module Module_Reg
                     Dim MRUList As String = CStr(key.GetValue("MRUList"))
                     ' MRUList lists value names in order of recent use. Its first character names
                     ' the most recently used program, e.g. "ba" reads value "b".
-                    AppName = CStr(key.GetValue(MRUList.Substring(0, 1)))
+                    If MRUList <> "" Then AppName = CStr(key.GetValue(MRUList.Substring(0, 1)))
                     key.Close()
                 Else
                     ' Throwing here jumps to the Catch, which falls back to the class registered
