@@ -202,7 +202,9 @@ Module Win_API
         'If the dialog name was returned okay
         'the user clicked "ok".
         Select Case m_lngApiReturn
-            Case 0 : If m_booCancelError Then
+            Case 0
+                m_lngExtendedError = CommDlgExtendedError()
+                If m_booCancelError Then
                     Err.Raise(2001)
                 End If
                 'Extract the information in the structure
@@ -218,6 +220,7 @@ Module Win_API
         Exit Sub
         '================================================================
 ShowFileDialog_Error:
+        Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     ''' <summary>
