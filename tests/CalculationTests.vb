@@ -2,7 +2,7 @@ Imports System.IO
 Imports LanneVio.Module3
 Imports LanneVio.Module4
 
-''' <summary>The economical calculation, Form8 with Form9 (issue 6), and the rules of Module4.</summary>
+''' <summary>The economical calculation, Form8 with Form9, and the rules of Module4.</summary>
 <Collection("LanneVio")>
 Public Class CalculationTests
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Form11, the menu that LanneVio starts to (issue: start, languages, buttons).</summary>
+''' <summary>Form11, the menu that LanneVio starts to: start, languages, buttons.</summary>
 <Collection("LanneVio")>
 Public Class MenuTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports LanneVio
 
-''' <summary>Form2, the selection window that Form11's button 0 opens (issue 5).</summary>
+''' <summary>Form2, the selection window that Form11's button 0 opens.</summary>
 <Collection("LanneVio")>
 Public Class SelectionTests
 
