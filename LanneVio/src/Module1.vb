@@ -1257,14 +1257,10 @@ HE:
         With Frm.Picture1
 
             'コピー表示
-            CDiagrarm = New Bitmap(.Image)
-            disp_Diagram = New Bitmap(.Image)
             bmpDiagram0 = New Bitmap(.Image)
 
-            ' Both are replaced by empty, transparent bitmaps of the box size. Only bmpDiagram0
-            ' keeps the base chart drawn by Disp_Diagram_Init.
-            CDiagrarm.Dispose()
-            disp_Diagram.Dispose()
+            ' Both are empty, transparent bitmaps of the box size. Only bmpDiagram0 keeps the base
+            ' chart drawn by Disp_Diagram_Init.
             CDiagrarm = New Bitmap(.Width, .Height)
             disp_Diagram = New Bitmap(.Width, .Height)
 
