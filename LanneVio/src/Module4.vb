@@ -1126,9 +1126,9 @@ Module Module4
             ' Adding 0.5 before Fix rounds half up.
             If .Text1(0).ReadOnly = True Then
                 If GT_Airflow = 0 Then
-                    .Text1(0).Text = CType(Fix(G_Cal_SAV + 0.5), Double).ToString
+                    .Text1(0).Text = Fix(G_Cal_SAV + 0.5).ToString
                 Else
-                    .Text1(0).Text = Fix(Airflow_Change(CType(G_Cal_SAV, Double)) + 0.5).ToString
+                    .Text1(0).Text = Fix(Airflow_Change(G_Cal_SAV) + 0.5).ToString
                 End If
             End If
         End With

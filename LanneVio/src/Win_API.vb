@@ -160,7 +160,6 @@ Module Win_API
         Dim ofn As OpenFilename
 
         On Error GoTo ShowFileDialog_Error
-        m_intAction = m_intAction
         m_lngApiReturn = 0
         m_lngExtendedError = 0
         'If More than 254 characters are considered, 
