@@ -239,9 +239,9 @@ Partial Public Class Form2
         End If
         Filename_Check = Win_API.Get_FileName(Filename_Check, 3) & "los"
 
-        MB_ret = 1
-        ' Dir returns an empty string when the file is absent, so MB_ret keeps 1, which equals
-        ' MsgBoxResult.Ok, and the save goes ahead without asking.
+        MB_ret = MsgBoxResult.Ok
+        ' Dir returns an empty string when the file is absent, so MB_ret keeps MsgBoxResult.Ok,
+        ' and the save goes ahead without asking.
         If Dir(Filename_Check) <> Nothing Then
             MB_ret = MsgBox("Confirm File Overwite", MsgBoxStyle.OkCancel)
         End If

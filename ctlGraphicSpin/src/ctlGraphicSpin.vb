@@ -115,13 +115,12 @@ Partial Public Class ctlGraphicSpin
     End Sub
 
     ''' <summary>
-    ''' Literal 0 equals mstateNormal. Putting the 500 ms interval back makes the next press wait
-    ''' the full delay again.
+    ''' Putting the 500 ms interval back makes the next press wait the full delay again.
     ''' </summary>
     Private Sub PicSpinButton_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles PicSpinButton.MouseUp
-        mvarState = 0
+        mvarState = mstateNormal
         Timer1.Enabled = False
-        Timer1.Interval = 500
+        Timer1.Interval = mintDoubleClickTime
         mDraw()
     End Sub
 
@@ -191,8 +190,7 @@ Partial Public Class ctlGraphicSpin
     Private Sub UserControl_Initialize()
         Me.DoubleBuffered = True
 
-        ' 0 = normal, 1 = inc triangle pressed, 2 = dec triangle pressed
-        mvarState = 0
+        mvarState = mstateNormal
         mResize()
     End Sub
 
