@@ -272,11 +272,11 @@ Friend Class clsINICtrl
         '対象の文字列が見つかりません
         '追加
         If Cp = 0 Then
-            ' Appends a line break and the upper-case header. The whole text in cFileDataU is then
-            ' upper-cased.
+            ' Appends a line break and the upper-case header. cFileDataU takes the new text in its
+            ' own case.
             cFileData = System.Text.Encoding.GetEncoding("utf-8").GetBytes(cFileDataU & vbCrLf & "[" & UCase(tSection) & "]" & vbCrLf)
             tMemo = System.Text.Encoding.GetEncoding("utf-8").GetString(cFileData)
-            cFileDataU = UCase(tMemo)
+            cFileDataU = tMemo
             cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(cFileDataU)
             cWriteFlg = True
             Cp = InStr(1, cFileDataU, tStr1, CompareMethod.Binary)
@@ -299,7 +299,7 @@ Friend Class clsINICtrl
                 tStr3 = tStr3 & Mid(tMemo, Cp4)
                 tMemo = tStr3
                 cFileData = System.Text.Encoding.GetEncoding("utf-8").GetBytes(tMemo)
-                cFileDataU = UCase(tMemo)
+                cFileDataU = tMemo
                 cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(tMemo)
                 cWriteFlg = True
             Else
@@ -312,7 +312,7 @@ Friend Class clsINICtrl
                     tStr3 = tStr3 & Mid(tMemo, Cp3 + 2)
                     tMemo = tStr3
                     cFileData = System.Text.Encoding.GetEncoding("utf-8").GetBytes(tMemo)
-                    cFileDataU = UCase(tMemo)
+                    cFileDataU = tMemo
                     cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(cFileDataU)
                     cWriteFlg = True
                 Else
@@ -321,7 +321,7 @@ Friend Class clsINICtrl
                     tMemo = tMemo & tKey & "=" & tData & vbCrLf
                     cFileData = System.Text.Encoding.GetEncoding("utf-8").GetBytes(tMemo)
                     cFileDataU = System.Text.Encoding.GetEncoding("utf-8").GetString(System.Text.Encoding.GetEncoding("utf-8").GetBytes(UCase(tMemo)))
-                    cFileDataU = UCase(tMemo)
+                    cFileDataU = tMemo
                     cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(cFileDataU)
                     cWriteFlg = True
                 End If
