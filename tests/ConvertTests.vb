@@ -35,7 +35,8 @@ Public Class ConvertTests
     <Fact>
     Public Sub EditedCaptionAndFont_AreSavedReadBackAndShownByLanneVio()
         Dim copy As String = Path.Combine("Conf", "Edited.lng")
-        File.Copy(Path.Combine("Conf", "Deutsch.lng"), copy, True)
+        ' Two blank lines before the captions: saving drops them and keeps the file's end.
+        File.WriteAllText(copy, File.ReadAllText(Path.Combine("Conf", "Deutsch.lng")).Replace("[TranslationList]", vbCrLf & vbCrLf & "[TranslationList]"))
         Try
             Open("Edited")
             Editor.grdCaption.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "Exit").Cells(1).Value = "Ende"
@@ -47,6 +48,7 @@ Public Class ConvertTests
             Assert.Equal("DejaVu Sans", Editor.txtFont.Text)
             Dim text As String = File.ReadAllText(copy)
             Assert.Equal(1, text.Split(New String() {"Exit="}, StringSplitOptions.None).Length - 1)
+            Assert.EndsWith("Cooling(Summer)=Aussenluftlast Kühlen(Sommer)" & vbCrLf, text)
             Assert.Equal("Ende", App.RunChild("caption", "Edited").Trim())
         Finally
             Editor.Hide()

@@ -176,8 +176,8 @@ Friend Class clsINICtrl
             End If
             If Left(cFileDataU, 1) = vbCr Then cFileDataU = Mid(cFileDataU, 2)
             If Left(cFileDataU, 1) = vbLf Then cFileDataU = Mid(cFileDataU, 2)
-            cFileDataU = System.Text.Encoding.GetEncoding("utf-8").GetString(System.Text.Encoding.GetEncoding("utf-8").GetBytes(cFileDataU))
-            cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(UCase(cFileDataU))
+            cFileData = System.Text.Encoding.GetEncoding("utf-8").GetBytes(cFileDataU)
+            cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(cFileDataU)
             rtn = CloseHandle(cFileHandle)
             cFileHandle = 0
             ' The load handle is closed and the file is reopened with TRUNCATE_EXISTING, so the
