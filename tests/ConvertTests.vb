@@ -29,7 +29,17 @@ Public Class ConvertTests
         Assert.Contains("English", Editor.cboLanguage.Items.Cast(Of String)())
         Assert.Equal("Beenden", Caption("Exit"))
         Assert.Equal("Microsoft Sans Serif", Editor.txtFont.Text)
-        Editor.Hide()
+        ' A new language's empty file shows each key as its caption.
+        Dim empty As String = Path.Combine("Conf", "Empty.lng")
+        File.WriteAllText(empty, "")
+        Editor.Close()
+        Try
+            Open("Empty")
+            Assert.Equal("Exit", Caption("Exit"))
+        Finally
+            Editor.Hide()
+            File.Delete(empty)
+        End Try
     End Sub
 
     <Fact>

@@ -101,7 +101,7 @@ Friend Class clsINICtrl
         'cFileDateの終端コードチェック
         i = cFileData.GetUpperBound(0)
         TmpC = System.Text.Encoding.GetEncoding("utf-8").GetString(cFileData)
-        tByte = System.Text.Encoding.GetEncoding("utf-8").GetBytes(TmpC.Substring(TmpC.Length - 2))
+        tByte = System.Text.Encoding.GetEncoding("utf-8").GetBytes(Right(TmpC, 2))
         ' The text must end in CRLF because mReadKey finds the end of a value by the next CRLF.
         ' Two bytes are appended when it does not.
         If System.Text.Encoding.GetEncoding("utf-8").GetString(tByte) <> vbCrLf Then
