@@ -181,40 +181,39 @@ Public Class ExcelMyControl
 
             borders = xlRange.Borders
             ' An edge is drawn only when its weight text is non-blank; a line style alone draws
-            ' nothing. The weight fields must hold strings (empty for none), not Nothing, because
-            ' Trim is called on them.
-            If ExcelLineControle.weight1.Trim <> "" Then
+            ' nothing. A weight field left Nothing counts as blank.
+            If Trim(ExcelLineControle.weight1) <> "" Then
                 border = borders(Excel.XlBordersIndex.xlEdgeTop)
                 border.Weight = weight_(1)
                 border.LineStyle = style_(1)
                 ReleaseObject(border)
             End If
-            If ExcelLineControle.weight2.Trim <> "" Then
+            If Trim(ExcelLineControle.weight2) <> "" Then
                 border = borders(Excel.XlBordersIndex.xlEdgeLeft)
                 border.Weight = weight_(2)
                 border.LineStyle = style_(2)
                 ReleaseObject(border)
             End If
-            If ExcelLineControle.weight3.Trim <> "" Then
+            If Trim(ExcelLineControle.weight3) <> "" Then
                 border = borders(Excel.XlBordersIndex.xlEdgeRight)
                 border.Weight = weight_(3)
                 border.LineStyle = style_(3)
                 ReleaseObject(border)
             End If
-            If ExcelLineControle.weight4.Trim <> "" Then
+            If Trim(ExcelLineControle.weight4) <> "" Then
                 border = borders(Excel.XlBordersIndex.xlEdgeBottom)
                 border.Weight = weight_(4)
                 border.LineStyle = style_(4)
                 ReleaseObject(border)
             End If
-            If ExcelLineControle.weight5.Trim <> "" Then
+            If Trim(ExcelLineControle.weight5) <> "" Then
                 border = borders(Excel.XlBordersIndex.xlInsideVertical)
                 border.Weight = weight_(5)
                 border.LineStyle = style_(5)
                 ReleaseObject(border)
             End If
             ' This last border is not released inside the block; the Finally below releases it.
-            If ExcelLineControle.weight6.Trim <> "" Then
+            If Trim(ExcelLineControle.weight6) <> "" Then
                 border = borders(Excel.XlBordersIndex.xlInsideHorizontal)
                 border.Weight = weight_(6)
                 border.LineStyle = style_(6)
