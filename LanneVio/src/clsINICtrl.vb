@@ -320,7 +320,6 @@ Friend Class clsINICtrl
                     ' CRLF, so the key starts on its own line.
                     tMemo = tMemo & tKey & "=" & tData & vbCrLf
                     cFileData = System.Text.Encoding.GetEncoding("utf-8").GetBytes(tMemo)
-                    cFileDataU = System.Text.Encoding.GetEncoding("utf-8").GetString(System.Text.Encoding.GetEncoding("utf-8").GetBytes(UCase(tMemo)))
                     cFileDataU = tMemo
                     cFileSize = System.Text.Encoding.GetEncoding("utf-8").GetByteCount(cFileDataU)
                     cWriteFlg = True
